@@ -350,9 +350,8 @@ Public Class frmfactorha
     Private Sub btnvaziat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnvaziat.Click
         If DataGridView1.Rows.Count = 0 Then Exit Sub
         frmvaziat.Show()
-        ' Here fnumber takes column 0, headed "id", while the edit path takes the number column.
-        fnumber = DataGridView1.CurrentRow.Cells(0).Value.ToString
-        frmvaziat.Label1.Text = "فاکتور شماره: " & DataGridView1.CurrentRow.Cells(0).Value.ToString
+        fnumber = DataGridView1.CurrentRow.Cells(1).Value.ToString
+        frmvaziat.Label1.Text = "فاکتور شماره: " & DataGridView1.CurrentRow.Cells(1).Value.ToString
         frmvaziat.Label3.Text = "طرف حساب: " & DataGridView1.CurrentRow.Cells(5).Value.ToString
         frmvaziat.cbovaziat.Text = DataGridView1.CurrentRow.Cells(4).Value.ToString
         frmvaziat.txtdate.Text = DataGridView1.CurrentRow.Cells(14).Value.ToString

@@ -23,7 +23,7 @@ Partial Class frmkalaha
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmkalaha))
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.DataGridView1 = New BoundGridView()
         Me.cbosearch = New System.Windows.Forms.ComboBox()
         Me.txtsearch = New System.Windows.Forms.TextBox()
         Me.btndelete = New System.Windows.Forms.Button()

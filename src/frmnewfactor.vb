@@ -97,4 +97,11 @@ Public Class frmnewfactor
     Private Sub btnaddtaraf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnaddtaraf.Click
         frmmoshtarian.Show()
     End Sub
+
+    ''' <summary>
+    ''' Ends a header edit, saved or not, so the next new invoice is inserted.
+    ''' </summary>
+    Private Sub frmnewfactor_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        ef = False
+    End Sub
 End Class

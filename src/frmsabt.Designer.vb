@@ -39,7 +39,7 @@ Partial Class frmsabt
         Me.Label17 = New System.Windows.Forms.Label()
         Me.btndelete = New System.Windows.Forms.Button()
         Me.btnedit = New System.Windows.Forms.Button()
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.DataGridView1 = New BoundGridView()
         Me.btnsabtkala = New System.Windows.Forms.Button()
         Me.cbokala = New System.Windows.Forms.ComboBox()
         Me.txtvahed = New System.Windows.Forms.TextBox()

@@ -7,8 +7,8 @@ Imports System.Data.SqlServerCe
 ''' </summary>
 Public Class frmsabt
     ''' <summary>
-    ''' Saved to factorha as the text "True" or "False". btndelete_Click writes these without
-    ''' reading the controls, so it saves whatever was last set here, False before any save.
+    ''' Saved to factorha as the text "True" or "False", read from chkmohr and cbonoetakhfif just
+    ''' before each save.
     ''' </summary>
     Dim takhfifpercent As Boolean
     Dim mohrcheck As Boolean
@@ -200,9 +200,8 @@ Public Class frmsabt
     End Sub
 
     ''' <summary>
-    ''' Recomputes the totals with the current tax and discount and saves the print settings. This
-    ''' update does not write mablaghkol, so the stored total changes only when items are added,
-    ''' edited or deleted.
+    ''' Recomputes the totals with the current tax and discount and saves them with the print
+    ''' settings.
     ''' </summary>
     Private Sub btnsabt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsabt.Click
         Dim i As Integer = 1
@@ -271,7 +270,7 @@ Public Class frmsabt
 
         ' A failed SetData ends the handler before the message, after the labels have already been
         ' updated.
-        If Not SetData("Update factorha set maliat= '" & SqlText(Trim(txtmaliat.Text)) & "', takhfif= '" & SqlText(Trim(txttakhfif.Text)) & "', ghaleb= '" & SqlText(Trim(cboghaleb.Text)) & "', ravesh= '" & SqlText(Trim(cboravesh.Text)) & "', tozihchap= '" & SqlText(Trim(txttozihchap.Text)) & "', tarikhv= '" & connection_codes.MiladiToShamsi2(Today()) & "', takhfifpercent= '" & takhfifpercent & "', mohrcheck= '" & mohrcheck & "' where number='" & SqlText(fnumber) & "'") Then
+        If Not SetData("Update factorha set mablaghkol='" & majmoe & "', maliat= '" & SqlText(Trim(txtmaliat.Text)) & "', takhfif= '" & SqlText(Trim(txttakhfif.Text)) & "', ghaleb= '" & SqlText(Trim(cboghaleb.Text)) & "', ravesh= '" & SqlText(Trim(cboravesh.Text)) & "', tozihchap= '" & SqlText(Trim(txttozihchap.Text)) & "', tarikhv= '" & connection_codes.MiladiToShamsi2(Today()) & "', takhfifpercent= '" & takhfifpercent & "', mohrcheck= '" & mohrcheck & "' where number='" & SqlText(fnumber) & "'") Then
             Exit Sub
         Else
         End If
@@ -592,6 +591,8 @@ Public Class frmsabt
                 majmoe = jammablagh + jammaliat - takhfifkol
                 lbltakhfif.Text = String.Format("{0:N0}", Long.Parse(takhfifkol))
                 lblmajmoe.Text = String.Format("{0:N0}", Long.Parse(majmoe))
+                mohrcheck = chkmohr.Checked
+                takhfifpercent = cbonoetakhfif.SelectedIndex <> 0
                 If Not SetData("Update factorha set mablaghkol='" & majmoe & "', maliat= '" & SqlText(Trim(txtmaliat.Text)) & "', takhfif= '" & SqlText(Trim(txttakhfif.Text)) & "', ghaleb= '" & SqlText(Trim(cboghaleb.Text)) & "', ravesh= '" & SqlText(Trim(cboravesh.Text)) & "', tozihchap= '" & SqlText(Trim(txttozihchap.Text)) & "', tarikhv= '" & connection_codes.MiladiToShamsi2(Today()) & "' , takhfifpercent= '" & takhfifpercent & "', mohrcheck= '" & mohrcheck & "' where number='" & SqlText(fnumber) & "'") Then
                     Exit Sub
                 Else
@@ -680,6 +681,14 @@ Public Class frmsabt
         txtvahed.Text = search2.ExecuteScalar()
         txtmeghdar.Text = "1"
 
+    End Sub
+
+    ''' <summary>
+    ''' A picked product's name goes into the box before SelectedIndexChanged reads it, also when the
+    ''' same item is picked again after the box was emptied; Mono's combo leaves the box empty then.
+    ''' </summary>
+    Private Sub cbokala_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs) Handles cbokala.SelectionChangeCommitted
+        cbokala.Text = cbokala.GetItemText(cbokala.SelectedItem)
     End Sub
 
     Private Sub btnchap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnchap.Click
