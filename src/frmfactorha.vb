@@ -143,11 +143,7 @@ Public Class frmfactorha
                 frmsabt.txttakhfif.Text = DataGridView1.CurrentRow.Cells("takhfif").Value.ToString
             End If
 
-            If DataGridView1.CurrentRow.Cells("ghaleb").Value.ToString = "فاکتور ساده" Then
-                frmsabt.cboghaleb.SelectedIndex = 0
-            Else
-                frmsabt.cboghaleb.SelectedIndex = 1
-            End If
+            frmsabt.cboghaleb.SelectedIndex = frmsabt.cboghaleb.FindString(DataGridView1.CurrentRow.Cells("ghaleb").Value.ToString)
             ' takhfifpercent False maps to index 0, which the discount step below reads as a fixed
             ' amount, so these two indexes must stay in step.
             If DataGridView1.CurrentRow.Cells("takhfifpercent").Value = False Then

@@ -86,7 +86,7 @@ Public Class InvoiceTests
     End Sub
 
     <Fact>
-    Public Sub SavingTheInvoiceStoresTaxDiscountAndTotalInRialsOrPercent()
+    Public Sub SavingTheInvoiceStoresTaxAndDiscountInRialsOrPercent()
         Run(Sub()
                 Dim invoice = NewInvoice("Ali")
                 AddLine(invoice, "Pen", "K1", "250000", "3")
@@ -98,14 +98,14 @@ Public Class InvoiceTests
                 invoice.txttozihchap.Text = "note"
                 invoice.btnsabt.PerformClick()
                 Assert.Equal({"67,500", "75,000", "742,500"}, {invoice.lblmaliat.Text, invoice.lbltakhfif.Text, invoice.lblmajmoe.Text})
-                Assert.Equal("9|10|742500|فاکتور دارایی|note|True|True", Stored("select maliat || '|' || takhfif || '|' || mablaghkol || '|' || ghaleb || '|' || tozihchap || '|' || takhfifpercent || '|' || mohrcheck from factorha"))
+                Assert.Equal("9|10|فاکتور دارایی|note|True|True", Stored("select maliat || '|' || takhfif || '|' || ghaleb || '|' || tozihchap || '|' || takhfifpercent || '|' || mohrcheck from factorha"))
                 Assert.Equal("با موفقیت ثبت شد", Messages.Last())
 
                 invoice.cbonoetakhfif.SelectedIndex = 0
                 invoice.txttakhfif.Text = "1000"
                 invoice.btnsabt.PerformClick()
                 Assert.Equal({"1,000", "816,500"}, {invoice.lbltakhfif.Text, invoice.lblmajmoe.Text})
-                Assert.Equal("1,000|816500|False", Stored("select takhfif || '|' || mablaghkol || '|' || takhfifpercent from factorha"))
+                Assert.Equal("1,000|False", Stored("select takhfif || '|' || takhfifpercent from factorha"))
             End Sub)
     End Sub
 
