@@ -36,7 +36,7 @@ Public Class frmposhtiban
         dir.Description = "انتخاب مکان ذخیره فایل پشتیبان"
 
         If dir.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Dim dname As String = (MiladiToShamsi2(Today) & "_" & (Date.Now.ToString("HH-mm")) & ".sdf")
+            Dim dname As String = (MiladiToShamsi3(Today) & "_" & (Date.Now.ToString("HH-mm")) & ".sdf")
             ' This name has no leading backslash, so the separator is added here.
             txtposhtiban.Text = dir.SelectedPath & "\" & dname
 

@@ -2,17 +2,20 @@ Imports System.Threading
 
 ''' <summary>
 ''' Drives the program as a user does, on one thread of its own, as its forms expect: each test
-''' starts on a fresh Data.sdf and a fresh registry key, answers the message boxes the program
-''' shows, and closes every window it left open.
+''' starts on a fresh Data.sdf and a fresh registry key, answers the dialogs the program shows, and
+''' closes every window it left open.
 ''' </summary>
 Public Module Program
     ''' <summary>The texts of the message boxes shown during the current test.</summary>
     Public ReadOnly Messages As New List(Of String)
     ''' <summary>The button the next message boxes are answered with.</summary>
     Public Reply As DialogResult = DialogResult.Yes
+    ''' <summary>The file or folder the next file or folder dialog is answered with.</summary>
+    Public Chosen As String
 
     Private ReadOnly work As New System.Collections.Concurrent.BlockingCollection(Of Action)
-    Private WithEvents dialogWatch As Windows.Forms.Timer
+    ''' <summary>How many ticks each file or folder dialog has been open, since Mono's file view needs a moment.</summary>
+    Private ReadOnly dialogTicks As New Dictionary(Of Form, Integer)
 
     Friend ReadOnly Property Forms As Global.ChapFactor.My.MyProject.MyForms
         Get
@@ -24,8 +27,7 @@ Public Module Program
 
     Sub New()
         Dim ui As New Thread(Sub()
-                                 dialogWatch = New Windows.Forms.Timer With {.Interval = 20}
-                                 dialogWatch.Start()
+                                 WatchDialogs()
                                  For Each action As Action In work.GetConsumingEnumerable()
                                      action()
                                  Next
@@ -54,6 +56,37 @@ Public Module Program
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
+    ''' <summary>
+    ''' Runs the program from its own start (My.Application with frmmain) on a UI thread of its own,
+    ''' and the steps once frmmain shows. The jobs that end the program with Application.Exit run
+    ''' here, so the quit it posts stays in the program's loop; the windows open until then close.
+    ''' </summary>
+    Public Sub RunProgram(steps As Action)
+        CloseAll()
+        Dim failure As Exception = Nothing
+        Dim program As New Thread(Sub()
+                                      WatchDialogs()
+                                      Dim started As New Windows.Forms.Timer With {.Interval = 50}
+                                      AddHandler started.Tick, Sub()
+                                                                   If Not Forms.frmmain.Visible Then Return
+                                                                   started.Stop()
+                                                                   Try
+                                                                       steps()
+                                                                   Catch ex As Exception
+                                                                       failure = ex
+                                                                   End Try
+                                                                   If Application.OpenForms.Count > 0 Then Forms.frmmain.Close()
+                                                               End Sub
+                                      started.Start()
+                                      Global.ChapFactor.My.MyProject.Application.Run(New String() {})
+                                  End Sub)
+        program.SetApartmentState(ApartmentState.STA)
+        program.IsBackground = True
+        program.Start()
+        Assert.True(program.Join(60000), "The program did not end.")
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
     Private Sub Fresh()
         Messages.Clear()
         Reply = DialogResult.Yes
@@ -74,19 +107,33 @@ Public Module Program
         Next
     End Sub
 
-    ''' <summary>Reads and answers each message box the program shows; they run modal loops of their own.</summary>
-    Private Sub dialogWatch_Tick(sender As Object, e As EventArgs) Handles dialogWatch.Tick
-        For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If open.GetType().Name = "MessageBoxForm" Then
-                Messages.Add(CStr(open.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(open)))
-                open.DialogResult = Reply
-            End If
-        Next
+    ''' <summary>Answers each dialog the program shows on this thread; each runs a modal loop of its own.</summary>
+    Private Sub WatchDialogs()
+        Dim watch As New Windows.Forms.Timer With {.Interval = 20}
+        AddHandler watch.Tick, AddressOf AnswerDialogs
+        watch.Start()
     End Sub
 
-    ''' <summary>Lets the forms handle what is queued for them, as a running program would.</summary>
-    Public Sub Pump()
-        Application.DoEvents()
+    Private Sub AnswerDialogs(sender As Object, e As EventArgs)
+        Dim hidden = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            Select Case open.GetType().Name
+                Case "MessageBoxForm"
+                    Messages.Add(CStr(open.GetType().GetField("msgbox_text", hidden).GetValue(open)))
+                    open.DialogResult = Reply
+                Case "DialogForm"
+                    dialogTicks(open) = If(dialogTicks.ContainsKey(open), dialogTicks(open), 0) + 1
+                    If dialogTicks(open) < 25 Then Continue For
+                    Dim dialog As Object = GetType(CommonDialog).GetNestedType("DialogForm", hidden).GetField("owner", hidden).GetValue(open)
+                    If TypeOf dialog Is FileDialog Then
+                        DirectCast(GetType(FileDialog).GetField("fileNameComboBox", hidden).GetValue(dialog), ComboBox).Text = Chosen
+                        GetType(FileDialog).GetMethod("OnClickOpenSaveButton", hidden).Invoke(dialog, {Nothing, EventArgs.Empty})
+                    Else
+                        DirectCast(dialog, FolderBrowserDialog).SelectedPath = Chosen
+                        open.DialogResult = DialogResult.OK
+                    End If
+            End Select
+        Next
     End Sub
 End Module
 
