@@ -8,6 +8,7 @@ Public Class InvoiceTests
                 Dim header = Forms.frmnewfactor
                 Assert.Equal("1", header.txtnumber.Text)
                 Assert.Equal(Global.ChapFactor.connection_codes.MiladiToShamsi2(Today), header.txtdate.Text)
+                Assert.Equal({"Ali"}, header.cbokharidar.Items.Cast(Of DataRowView)().Select(Function(row) row("name")))
                 header.cbokharidar.Text = ""
                 header.btnaddtaraf.PerformClick()
                 DoubleClickRow(Forms.frmmoshtarian.DataGridView1, 0)
