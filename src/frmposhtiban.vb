@@ -96,4 +96,7 @@ Public Class frmposhtiban
         End If
     End Sub
 
+    Private Sub btnreturna_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnreturna.Click
+        Me.Close()
+    End Sub
 End Class

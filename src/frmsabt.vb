@@ -200,9 +200,8 @@ Public Class frmsabt
     End Sub
 
     ''' <summary>
-    ''' Recomputes the totals with the current tax and discount and saves the print settings. This
-    ''' update does not write mablaghkol, so the stored total changes only when items are added,
-    ''' edited or deleted.
+    ''' Recomputes the totals with the current tax and discount and saves them, with the print
+    ''' settings, to the invoice.
     ''' </summary>
     Private Sub btnsabt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsabt.Click
         Dim i As Integer = 1
@@ -271,7 +270,7 @@ Public Class frmsabt
 
         ' A failed SetData ends the handler before the message, after the labels have already been
         ' updated.
-        If Not SetData("Update factorha set maliat= '" & SqlText(Trim(txtmaliat.Text)) & "', takhfif= '" & SqlText(Trim(txttakhfif.Text)) & "', ghaleb= '" & SqlText(Trim(cboghaleb.Text)) & "', ravesh= '" & SqlText(Trim(cboravesh.Text)) & "', tozihchap= '" & SqlText(Trim(txttozihchap.Text)) & "', tarikhv= '" & connection_codes.MiladiToShamsi2(Today()) & "', takhfifpercent= '" & takhfifpercent & "', mohrcheck= '" & mohrcheck & "' where number='" & SqlText(fnumber) & "'") Then
+        If Not SetData("Update factorha set mablaghkol='" & majmoe & "', maliat= '" & SqlText(Trim(txtmaliat.Text)) & "', takhfif= '" & SqlText(Trim(txttakhfif.Text)) & "', ghaleb= '" & SqlText(Trim(cboghaleb.Text)) & "', ravesh= '" & SqlText(Trim(cboravesh.Text)) & "', tozihchap= '" & SqlText(Trim(txttozihchap.Text)) & "', tarikhv= '" & connection_codes.MiladiToShamsi2(Today()) & "', takhfifpercent= '" & takhfifpercent & "', mohrcheck= '" & mohrcheck & "' where number='" & SqlText(fnumber) & "'") Then
             Exit Sub
         Else
         End If

@@ -99,7 +99,7 @@ Public Class InvoiceTests
                 invoice.txttozihchap.Text = "note"
                 invoice.btnsabt.PerformClick()
                 Assert.Equal({"67,500", "75,000", "742,500"}, {invoice.lblmaliat.Text, invoice.lbltakhfif.Text, invoice.lblmajmoe.Text})
-                Assert.Equal("9|10|فاکتور دارایی|note|True|True", Stored("select maliat || '|' || takhfif || '|' || ghaleb || '|' || tozihchap || '|' || takhfifpercent || '|' || mohrcheck from factorha"))
+                Assert.Equal("9|10|فاکتور دارایی|note|True|True|742500", Stored("select maliat || '|' || takhfif || '|' || ghaleb || '|' || tozihchap || '|' || takhfifpercent || '|' || mohrcheck || '|' || mablaghkol from factorha"))
                 Assert.Equal("با موفقیت ثبت شد", Messages.Last())
 
                 invoice.cbonoetakhfif.SelectedIndex = 0

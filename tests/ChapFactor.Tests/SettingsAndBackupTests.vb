@@ -77,7 +77,8 @@ Public Class SettingsAndBackupTests
                 backup.btnposhtibang.PerformClick()
                 Assert.Equal("پشتیبان گیری با موفقیت انجام شد", Messages.Last())
                 Dim copy As String = Directory.GetFiles(chosenFolder).Single()
-                backup.Close()
+                backup.btnreturna.PerformClick()
+                Assert.False(backup.Visible)
                 Forms.frmposhtiban.Show()
                 Assert.StartsWith(chosenFolder & "\Data_", Forms.frmposhtiban.txtposhtiban.Text)
 
