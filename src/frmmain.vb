@@ -228,7 +228,11 @@ Public Class frmmain
 
     Private Sub Label1_Click(sender As System.Object, e As System.EventArgs) Handles Label1.Click
 
-        System.Diagnostics.Process.Start("https://www.vendor.example/")
+        Try
+            System.Diagnostics.Process.Start("https://www.vendor.example/")
+        Catch ex As System.ComponentModel.Win32Exception
+            System.Diagnostics.Process.Start("xdg-open", "https://www.vendor.example/")
+        End Try
 
     End Sub
 End Class

@@ -175,7 +175,11 @@ Public Class frmsabtnarm
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        System.Diagnostics.Process.Start(New System.Diagnostics.ProcessStartInfo("https://ralvinia.example/register/"))
+        Try
+            System.Diagnostics.Process.Start(New System.Diagnostics.ProcessStartInfo("https://ralvinia.example/register/"))
+        Catch ex As System.ComponentModel.Win32Exception
+            System.Diagnostics.Process.Start("xdg-open", "https://ralvinia.example/register/")
+        End Try
     End Sub
 
     Private Sub btnreturn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnreturn.Click

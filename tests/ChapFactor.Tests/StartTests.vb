@@ -30,4 +30,34 @@ Public Class StartTests
                 Assert.Empty(Messages)
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TheWebLinksHandTheirAddressesToXdgOpen()
+        Dim bin = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        Dim opened = IO.Path.Combine(bin, "opened")
+        IO.Directory.CreateDirectory(bin)
+        IO.File.WriteAllText(IO.Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & opened & """" & vbLf)
+        Diagnostics.Process.Start("chmod", "+x " & IO.Path.Combine(bin, "xdg-open")).WaitForExit()
+        Dim path = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & path)
+        Try
+            Run(Sub()
+                    Dim hidden = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                    Forms.frmmain.Show()
+                    GetType(Control).GetMethod("OnClick", hidden).Invoke(Forms.frmmain.Label1, {EventArgs.Empty})
+                    Forms.frmmain.btnsabtnarm.PerformClick()
+                    Dim link = Forms.frmsabtnarm.LinkLabel1
+                    GetType(LinkLabel).GetMethod("OnLinkClicked", hidden).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+                    Dim waited = Stopwatch.StartNew()
+                    While (Not IO.File.Exists(opened) OrElse IO.File.ReadAllLines(opened).Length < 2) AndAlso waited.ElapsedMilliseconds < 5000
+                        Threading.Thread.Sleep(50)
+                    End While
+                    Assert.Equal({"https://ralvinia.example/register/", "https://www.vendor.example/"}, IO.File.ReadAllLines(opened).OrderBy(Function(line) line))
+                    Assert.True(Forms.frmmain.Visible)
+                    Assert.True(Forms.frmsabtnarm.Visible)
+                End Sub)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path)
+        End Try
+    End Sub
 End Class
