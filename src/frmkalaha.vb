@@ -6,6 +6,7 @@ Public Class frmkalaha
         If DataGridView1.Rows.Count = 0 Then Exit Sub
 
         crow = DataGridView1.CurrentCell.RowIndex
+        cid = DataGridView1.CurrentRow.Cells(0).Value.ToString
         txtname.Text = DataGridView1.CurrentRow.Cells("kala").Value.ToString
         txtcode.Text = DataGridView1.CurrentRow.Cells("code").Value.ToString
         txttozih.Text = DataGridView1.CurrentRow.Cells("tozihat").Value.ToString
@@ -21,6 +22,11 @@ Public Class frmkalaha
     ''' reloaded.
     ''' </summary>
     Dim crow As Integer
+    ''' <summary>
+    ''' Id of the row loaded by btnedit_Click. The update writes to that row even when another row
+    ''' is selected or searched for before the save.
+    ''' </summary>
+    Dim cid As String
 
 
     Private Sub btnsabtkala_Click(sender As Object, e As EventArgs) Handles btnsabtkala.Click
@@ -36,7 +42,7 @@ Public Class frmkalaha
 
         Else
 
-            If Not connection_codes.SetData("Update kalaha set kala='" & txtname.Text.Replace("'", "''") & "',code='" & txtcode.Text.Replace("'", "''") & "',tozihat='" & txttozih.Text.Replace("'", "''") & "',vahed='" & txtvahed.Text.Replace("'", "''") & "',baha='" & txtbaha.Text.Replace("'", "''") & "'where id='" & DataGridView1.CurrentRow.Cells(0).Value & "' ") Then
+            If Not connection_codes.SetData("Update kalaha set kala=N'" & txtname.Text.Replace("'", "''") & "',code=N'" & txtcode.Text.Replace("'", "''") & "',tozihat=N'" & txttozih.Text.Replace("'", "''") & "',vahed=N'" & txtvahed.Text.Replace("'", "''") & "',baha=N'" & txtbaha.Text.Replace("'", "''") & "'where id='" & cid & "' ") Then
                 MessageBox.Show("کد وارد شده تکراری است!", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, (MessageBoxOptions.RightAlign Or MessageBoxOptions.RtlReading))
                 Exit Sub
             End If

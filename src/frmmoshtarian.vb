@@ -12,6 +12,11 @@ Public Class frmmoshtarian
 
     End Sub
     Dim crow As Integer
+    ''' <summary>
+    ''' Id of the row loaded by btnedit_Click. The update writes to that row even when another row
+    ''' is selected or searched for before the save.
+    ''' </summary>
+    Dim cid As String
     Private Sub frmmoshtarian_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Index 0 is the first item in cbosearch, whose branch searches every column.
         cbosearch.SelectedIndex = 0
@@ -73,9 +78,9 @@ Public Class frmmoshtarian
 
             DataGridView1.DataSource = GetData("select * from moshtarian")
         Else
-            If Not SetData("Update moshtarian set name='" & SqlText(txtname.Text) & "',telefone='" & SqlText(txttelefone.Text) & "',email='" & SqlText(txtemail.Text) & "',address='" & SqlText(txtaddress.Text) & _
-                            "',sheghtesadi='" & SqlText(txtsheghtesadi.Text) & "',shmelli='" & SqlText(txtshmelli.Text) & "',shsabt='" & _
-                            SqlText(txtshsabt.Text) & "',shposti='" & SqlText(txtshposti.Text) & "',tozihat='" & SqlText(txttozih.Text) & "'where id='" & DataGridView1.CurrentRow.Cells(0).Value & "' ") Then
+            If Not SetData("Update moshtarian set name=N'" & SqlText(txtname.Text) & "',telefone=N'" & SqlText(txttelefone.Text) & "',email=N'" & SqlText(txtemail.Text) & "',address=N'" & SqlText(txtaddress.Text) & _
+                            "',sheghtesadi=N'" & SqlText(txtsheghtesadi.Text) & "',shmelli=N'" & SqlText(txtshmelli.Text) & "',shsabt=N'" & _
+                            SqlText(txtshsabt.Text) & "',shposti=N'" & SqlText(txtshposti.Text) & "',tozihat=N'" & SqlText(txttozih.Text) & "'where id='" & cid & "' ") Then
                 MessageBox.Show("نام وارد شده تکراری است!", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign Or MessageBoxOptions.RtlReading)
                 Exit Sub
             End If
@@ -134,6 +139,7 @@ Public Class frmmoshtarian
 
         ' Saved so the same grid position can be reselected after the update reloads the grid.
         crow = DataGridView1.CurrentCell.RowIndex
+        cid = DataGridView1.CurrentRow.Cells(0).Value.ToString
         txtname.Text = DataGridView1.CurrentRow.Cells("name").Value.ToString
         txttelefone.Text = DataGridView1.CurrentRow.Cells("telefone").Value.ToString
         txtemail.Text = DataGridView1.CurrentRow.Cells("email").Value.ToString

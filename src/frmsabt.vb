@@ -16,6 +16,11 @@ Public Class frmsabt
     ''' Row index stored by btnedit_Click and reselected after the update reload.
     ''' </summary>
     Dim crow As Integer
+    ''' <summary>
+    ''' Id of the row loaded by btnedit_Click. The update writes to that row even when another row
+    ''' is selected before the save.
+    ''' </summary>
+    Dim cid As String
 
     ''' <summary>
     ''' Doubles single quotes so a value can sit inside a quoted literal in the built SQL, e.g.
@@ -406,9 +411,9 @@ Public Class frmsabt
                 End If
             Else
 
-                ' Updates the row whose id is in column 0 of the grid's current row. btnedit_Click
-                ' loaded the fields from that row and saved its index in crow.
-                SetData("Update fdetails set kala='" & SqlText(cbokala.Text) & "',code='" & SqlText(txtcode.Text) & "',meghdar='" & SqlText(txtmeghdar.Text) & "',vahed='" & SqlText(txtvahed.Text) & "',baha='" & SqlText(txtgheymat.Text) & "'where id='" & DataGridView1.CurrentRow.Cells(0).Value & "' ")
+                ' Updates the row whose id btnedit_Click saved in cid when it loaded the fields from
+                ' that row, and whose index it saved in crow.
+                SetData("Update fdetails set kala=N'" & SqlText(cbokala.Text) & "',code=N'" & SqlText(txtcode.Text) & "',meghdar=N'" & SqlText(txtmeghdar.Text) & "',vahed=N'" & SqlText(txtvahed.Text) & "',baha=N'" & SqlText(txtgheymat.Text) & "'where id='" & cid & "' ")
                 Dim connection As New SqlCeConnection
                 Dim sq As New SqlCeCommand
                 connection.ConnectionString = "Data Source=" & Application.StartupPath & "\Data.sdf;password=YOUR_DB_PASSWORD"
@@ -612,6 +617,7 @@ Public Class frmsabt
 
         Else
             crow = DataGridView1.CurrentCell.RowIndex
+            cid = DataGridView1.CurrentRow.Cells(0).Value.ToString
 
             ' Set the name first. When it matches a list item, the combo selects that item and
             ' raises SelectedIndexChanged. That handler fills code, price and unit from kalaha and

@@ -26,8 +26,10 @@ Public Class CustomerAndProductTests
                 Assert.Equal({"Reza", "031-777", "Esfahan"}, {customers.txtname.Text, customers.txttelefone.Text, customers.txtaddress.Text})
                 customers.txtshposti.Text = "81000"
                 customers.txtemail.Text = "reza@example.com"
+                customers.txtsearch.Text = "Ali"
                 customers.btnsabt.PerformClick()
                 Assert.Equal("81000|reza@example.com", Stored("select shposti || '|' || email from moshtarian where name = 'Reza'"))
+                Assert.Equal("Ali|021-555", Stored("select name || '|' || telefone from moshtarian where id = 1"))
                 Assert.True(customers.btnedit.Enabled)
 
                 For Each search In {("نام", "Re", "Reza"), ("تلفن", "021", "Ali"), ("ایمیل", "example", "Reza"), ("آدرس", "Teh", "Ali"),
@@ -93,8 +95,9 @@ Public Class CustomerAndProductTests
                 products.btnedit.PerformClick()
                 Assert.Equal({"K2", "Ink", "5,000"}, {products.txtcode.Text, products.txtname.Text, products.txtbaha.Text})
                 products.txttozih.Text = "blue"
+                SelectRow(grid, 0)
                 products.btnsabtkala.PerformClick()
-                Assert.Equal("blue", Stored("select tozihat from kalaha where code = 'K2'"))
+                Assert.Equal("K1:Pen:,K2:Ink:blue", Stored("select group_concat(code || ':' || kala || ':' || tozihat) from kalaha"))
 
                 For Each search In {("کد کالا", "K1", "Pen"), ("نام کالا", "In", "Ink"), ("بها", "250", "Pen"), ("توضیحات", "blue", "Ink"), ("همه موارد", "K", "Pen,Ink"), ("نام کالا", "Cup", "")}
                     products.cbosearch.SelectedItem = search.Item1

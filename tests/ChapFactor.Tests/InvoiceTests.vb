@@ -71,6 +71,7 @@ Public Class InvoiceTests
                 SelectRow(invoice.DataGridView1, 0)
                 invoice.btnedit.PerformClick()
                 invoice.txtmeghdar.Text = "4"
+                SelectRow(invoice.DataGridView1, 1)
                 invoice.btnsabtkala.PerformClick()
                 invoice.txtmaliat.Text = "9"
                 invoice.cbonoetakhfif.SelectedIndex = 1
