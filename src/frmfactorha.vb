@@ -218,13 +218,12 @@ Public Class frmfactorha
             frmsabt.lblmajmoe.Text = String.Format("{0:N0}", Long.Parse(mablaghkol))
 
             ' This form closes only after frmsabt is fully filled. An exception anywhere above
-            ' skips the close and shows no message, and frmsabt stays open with whatever was set
-            ' so far.
+            ' skips the close and is shown, and frmsabt stays open with whatever was set so far.
             Me.Close()
 
 
-        Catch
-
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign Or MessageBoxOptions.RtlReading)
         End Try
     End Sub
 

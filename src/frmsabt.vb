@@ -209,6 +209,9 @@ Public Class frmsabt
     ''' settings, to the invoice.
     ''' </summary>
     Private Sub btnsabt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsabt.Click
+        ' An emptied tax or discount box counts as 0.
+        If txtmaliat.Text = "" Then txtmaliat.Text = 0
+        If txttakhfif.Text = "" Then txttakhfif.Text = 0
         Dim i As Integer = 1
         For Each ROW As DataGridViewRow In DataGridView1.Rows
             If IsDBNull(ROW.Cells("meghdar").Value) Then
@@ -290,11 +293,15 @@ Public Class frmsabt
 
     Private Sub btnsabtkala_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsabtkala.Click
 
-        ' An empty quantity becomes 1. The text is compared with 0 as a number, so "0" and "00"
-        ' both count as zero, and non-numeric text fails the conversion.
+        ' An empty quantity becomes 1, and an empty price, tax or discount 0. The quantity is
+        ' compared with 0 as a number, so "0" and "00" both count as zero, and non-numeric text
+        ' fails the conversion.
         If txtmeghdar.Text = "" Then
             txtmeghdar.Text = 1
         End If
+        If txtgheymat.Text = "" Then txtgheymat.Text = 0
+        If txtmaliat.Text = "" Then txtmaliat.Text = 0
+        If txttakhfif.Text = "" Then txttakhfif.Text = 0
         ' Either a name or a code is enough to add a row.
         If cbokala.Text = "" And txtcode.Text = "" Then
             MessageBox.Show("لطفا نام کالا را وارد نمایید!", "خطا", _
@@ -528,6 +535,9 @@ Public Class frmsabt
             result = MessageBox.Show("رکورد(های)انتخاب شده حذف شود؟", "هشدار", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2, MessageBoxOptions.RightAlign Or
                                      MessageBoxOptions.RtlReading)
             If result = DialogResult.Yes Then
+                ' An emptied tax or discount box counts as 0.
+                If txtmaliat.Text = "" Then txtmaliat.Text = 0
+                If txttakhfif.Text = "" Then txttakhfif.Text = 0
                 For x = 0 To DataGridView1.RowCount - 1
                     If (DataGridView1.Rows(x).Selected) Then
                         Dim delqry As Boolean = SetData("delete from fdetails where id='" & DataGridView1.Rows(x).Cells(0).Value & "'")

@@ -108,6 +108,12 @@ Public Class InvoiceTests
                 invoice.btnsabt.PerformClick()
                 Assert.Equal({"1,000", "816,500"}, {invoice.lbltakhfif.Text, invoice.lblmajmoe.Text})
                 Assert.Equal("1,000|False", Stored("select takhfif || '|' || takhfifpercent from factorha"))
+
+                invoice.txtmaliat.Text = ""
+                invoice.txttakhfif.Text = ""
+                invoice.btnsabt.PerformClick()
+                Assert.Equal({"0", "0", "750,000"}, {invoice.lblmaliat.Text, invoice.lbltakhfif.Text, invoice.lblmajmoe.Text})
+                Assert.Equal("0|0|750000", Stored("select maliat || '|' || takhfif || '|' || mablaghkol from factorha"))
             End Sub)
     End Sub
 
@@ -117,6 +123,7 @@ Public Class InvoiceTests
                 Dim invoice = NewInvoice("Ali")
                 AddLine(invoice, "Pen", "K1", "1000", "1")
                 AddLine(invoice, "Ink", "K2", "2000", "1")
+                AddLine(invoice, "Free", "K3", "", "1")
                 invoice.cbonoetakhfif.SelectedIndex = 1
                 invoice.txttakhfif.Text = "10"
                 invoice.chkmohr.Checked = True
@@ -127,6 +134,7 @@ Public Class InvoiceTests
                 SelectRow(Forms.frmsabt.DataGridView1, 1)
                 Forms.frmsabt.btndelete.PerformClick()
                 Assert.Equal("True|True|900", Stored("select takhfifpercent || '|' || mohrcheck || '|' || mablaghkol from factorha"))
+                Assert.Equal("0", Stored("select baha from fdetails where kala = 'Free'"))
             End Sub)
     End Sub
 
