@@ -199,7 +199,7 @@ Public Module connection_codes
             font.FontFamily.GetEmHeight(font.Style)
         Dim Lines() As String = text.Split(New String() {vbCrLf}, StringSplitOptions.None)
         Lines = text.Split(New String() {vbCrLf}, StringSplitOptions.None)
-        For i_ponc = 0 To 0
+        For i_ponc = 0 To Lines.Length - 1
             ' Each line starts lineSpacing lower and its height shrinks by the same amount, so
             ' every line rectangle ends at layoutRect.Bottom.
             Dim thisLineRect As _

@@ -23,6 +23,17 @@ Public Class PrintTests
     End Function
 
     <Fact>
+    Public Sub MyDrawStringDrawsEveryLineBelowTheLastOne()
+        Using bitmap As New Drawing.Bitmap(100, 60), font As New Drawing.Font("DejaVu Sans", 12, Drawing.GraphicsUnit.Pixel)
+            Using g As Drawing.Graphics = Drawing.Graphics.FromImage(bitmap)
+                g.Clear(Drawing.Color.White)
+                Global.ChapFactor.connection_codes.MyDrawString(g, "A" & vbCrLf & "B", font, Drawing.Brushes.Black, New Drawing.RectangleF(0, 0, 100, 60), New Drawing.StringFormat())
+            End Using
+            Assert.Contains(Enumerable.Range(font.Height, 60 - font.Height), Function(y) Enumerable.Range(0, 100).Any(Function(x) bitmap.GetPixel(x, y).R < 128))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PrintingWritesTheChosenTemplateFilledWithTheInvoice()
         Run(Sub()
                 Dim invoice = TwoLineInvoice()
