@@ -244,7 +244,7 @@ Public Class frmfactorha
         Dim qstr As String = ""
         ' With an empty search box, only the type filter applies.
         If txtsearch.TextLength < 1 Then
-            qstr = "noe  Like '%" & cb & "%'"
+            qstr = "noe  Like N'%" & cb & "%'"
             DataGridView1.DataSource = GetData("SELECT  *  FROM    factorha   WHERE " & qstr)
         Else
             ' Apostrophes are removed from the search text before it goes into the LIKE literals,
@@ -256,33 +256,33 @@ Public Class frmfactorha
                 ' The field alternatives are grouped in parentheses so the type condition applies
                 ' to the whole group.
                 strfind = New String() { _
-                    "(number  Like '%", searchkey, "%' or date like '%", _
-                    searchkey, "%' or vaziat like '%", searchkey, "%' or kharidar like '%", searchkey, _
-                         "%' or mablaghkol like '%", searchkey, "%' or tozihat like'%", searchkey, "%') and noe  Like '%", cb, "%'"}
+                    "(number  Like N'%", searchkey, "%' or date like N'%", _
+                    searchkey, "%' or vaziat like N'%", searchkey, "%' or kharidar like N'%", searchkey, _
+                         "%' or mablaghkol like N'%", searchkey, "%' or tozihat like N'%", searchkey, "%') and noe  Like N'%", cb, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM    factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "شماره" Then
-                strfind = New String() {"number  Like '%", searchkey, "%' and noe  Like '%", cb, "%'"}
+                strfind = New String() {"number  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "تاریخ" Then
-                strfind = New String() {"date  Like '%", searchkey, "%' and noe  Like '%", cb, "%'"}
+                strfind = New String() {"date  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha   WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "وضعیت" Then
-                strfind = New String() {"vaziat Like '%", searchkey, "%' and noe  Like '%", cb, "%'"}
+                strfind = New String() {"vaziat Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "طرف حساب" Then
-                strfind = New String() {"kharidar  Like '%", searchkey, "%' and noe  Like '%", cb, "%'"}
+                strfind = New String() {"kharidar  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "مبلغ کل" Then
-                strfind = New String() {"mablaghkol  Like '%", searchkey, "%' and noe  Like '%", cb, "%'"}
+                strfind = New String() {"mablaghkol  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "توضیحات" Then
-                strfind = New String() {"tozihat  Like '%", searchkey, "%' and noe  Like '%", cb, "%'"}
+                strfind = New String() {"tozihat  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             End If
@@ -297,39 +297,39 @@ Public Class frmfactorha
         Dim qstr As String = ""
         Dim strfind() As String
         If txtsearch.TextLength < 1 Then
-            qstr = "noe  Like '%" & cb & "%'"
+            qstr = "noe  Like N'%" & cb & "%'"
             DataGridView1.DataSource = GetData("SELECT  *  FROM    factorha   WHERE " & qstr)
         Else
             searchkey = txtsearch.Text.Replace("'", "").Trim
             If cbosearch.SelectedItem = "همه موارد" Then
                 strfind = New String() { _
-                    "(number  Like '%", searchkey, "%' or date like '%", _
-                    searchkey, "%' or vaziat like '%", searchkey, "%' or kharidar like '%", searchkey, _
-                         "%' or mablaghkol like '%", searchkey, "%' or tozihat like'%", searchkey, "%') and noe  Like '%", cb, "%'"}
+                    "(number  Like N'%", searchkey, "%' or date like N'%", _
+                    searchkey, "%' or vaziat like N'%", searchkey, "%' or kharidar like N'%", searchkey, _
+                         "%' or mablaghkol like N'%", searchkey, "%' or tozihat like N'%", searchkey, "%') and noe  Like N'%", cb, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM    factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "شماره" Then
-                strfind = New String() {"number  Like '%", searchkey, "%' and noe  Like '%", cb, "%'"}
+                strfind = New String() {"number  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "تاریخ" Then
-                strfind = New String() {"date  Like '%", searchkey, "%' and noe  Like '%", cb, "%'"}
+                strfind = New String() {"date  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha   WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "وضعیت" Then
-                strfind = New String() {"vaziat Like '%", searchkey, "%' and noe  Like '%", cb, "%'"}
+                strfind = New String() {"vaziat Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "طرف حساب" Then
-                strfind = New String() {"kharidar  Like '%", searchkey, "%' and noe  Like '%", cb, "%'"}
+                strfind = New String() {"kharidar  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "مبلغ کل" Then
-                strfind = New String() {"mablaghkol  Like '%", searchkey, "%' and noe  Like '%", cb, "%'"}
+                strfind = New String() {"mablaghkol  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "توضیحات" Then
-                strfind = New String() {"tozihat  Like '%", searchkey, "%' and noe  Like '%", cb, "%'"}
+                strfind = New String() {"tozihat  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             End If

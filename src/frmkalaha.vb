@@ -118,29 +118,29 @@ Public Class frmkalaha
             ' an item there leaves its search branch unreachable.
             If cbosearch.SelectedItem = "همه موارد" Then
 
-                searchCriteria = "code  Like '%" & pattern & "%' or kala like '%" & pattern & "%' or baha like '%" & pattern & "%' or tozihat like '%" & pattern & "%'"
+                searchCriteria = "code  Like N'%" & pattern & "%' or kala like N'%" & pattern & "%' or baha like N'%" & pattern & "%' or tozihat like N'%" & pattern & "%'"
 
                 DataGridView1.DataSource = connection_codes.GetData("SELECT  *  FROM    kalaha    WHERE  " & searchCriteria)
 
             ElseIf cbosearch.SelectedItem = "کد کالا" Then
-                searchCriteria = "code  Like '%" & pattern & "%'"
+                searchCriteria = "code  Like N'%" & pattern & "%'"
 
                 DataGridView1.DataSource = connection_codes.GetData("SELECT  *  FROM     kalaha    WHERE  " & searchCriteria)
 
             ElseIf cbosearch.SelectedItem = "نام کالا" Then
-                searchCriteria = "kala  Like '%" & pattern & "%'"
+                searchCriteria = "kala  Like N'%" & pattern & "%'"
 
                 DataGridView1.DataSource = connection_codes.GetData("SELECT  *  FROM     kalaha   WHERE  " & searchCriteria)
 
 
             ElseIf cbosearch.SelectedItem = "بها" Then
-                searchCriteria = "baha Like '%" & pattern & "%'"
+                searchCriteria = "baha Like N'%" & pattern & "%'"
 
                 DataGridView1.DataSource = connection_codes.GetData("SELECT  *  FROM     kalaha    WHERE  " & searchCriteria)
 
 
             ElseIf cbosearch.SelectedItem = "توضیحات" Then
-                searchCriteria = "tozihat  Like '%" & pattern & "%'"
+                searchCriteria = "tozihat  Like N'%" & pattern & "%'"
                 DataGridView1.DataSource = connection_codes.GetData("SELECT  *  FROM     kalaha    WHERE  " & searchCriteria)
             End If
         End If

@@ -185,41 +185,41 @@ Public Class frmmoshtarian
             ' Each branch compares against an item text of cbosearch exactly. If an item is
             ' renamed there but not here, no branch runs and the grid keeps its previous rows.
             If cbosearch.SelectedItem = "همه موارد" Then
-                str2 = "name  Like '%" & str1 & "%' or company like '%" & str1 & "%' or mobile like '%" & str1 & "%' or telefone like '%" & str1 & "%' or email like '%" & str1 & _
-                    "%' or address like '%" & str1 & "%' or sheghtesadi like '%" & str1 & "%' or shmelli like '%" & str1 & "%' or shsabt like '%" & str1 & "%' or shposti like '%" & str1 & "%' or tozihat like '%" & str1 & "%'"
+                str2 = "name  Like N'%" & str1 & "%' or company like N'%" & str1 & "%' or mobile like N'%" & str1 & "%' or telefone like N'%" & str1 & "%' or email like N'%" & str1 & _
+                    "%' or address like N'%" & str1 & "%' or sheghtesadi like N'%" & str1 & "%' or shmelli like N'%" & str1 & "%' or shsabt like N'%" & str1 & "%' or shposti like N'%" & str1 & "%' or tozihat like N'%" & str1 & "%'"
                 DataGridView1.DataSource = GetData("SELECT  *  FROM    moshtarian    WHERE  " & str2)
             ElseIf cbosearch.SelectedItem = "نام" Then
-                str2 = "name  Like '%" & str1 & "%'"
+                str2 = "name  Like N'%" & str1 & "%'"
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
             ElseIf cbosearch.SelectedItem = "شرکت" Then
-                str2 = "company  Like '%" & str1 & "%'"
+                str2 = "company  Like N'%" & str1 & "%'"
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian   WHERE  " & str2)
             ElseIf cbosearch.SelectedItem = "موبایل" Then
-                str2 = "mobile Like '%" & str1 & "%'"
+                str2 = "mobile Like N'%" & str1 & "%'"
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
             ElseIf cbosearch.SelectedItem = "تلفن" Then
-                str2 = "telefone  Like '%" & str1 & "%'"
+                str2 = "telefone  Like N'%" & str1 & "%'"
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
             ElseIf cbosearch.SelectedItem = "ایمیل" Then
-                str2 = "email  Like '%" & str1 & "%'"
+                str2 = "email  Like N'%" & str1 & "%'"
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
             ElseIf cbosearch.SelectedItem = "آدرس" Then
-                str2 = "address  Like '%" & str1 & "%'"
+                str2 = "address  Like N'%" & str1 & "%'"
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
             ElseIf cbosearch.SelectedItem = "شماره اقتصادی" Then
-                str2 = "sheghtesadi  Like '%" & str1 & "%'"
+                str2 = "sheghtesadi  Like N'%" & str1 & "%'"
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
             ElseIf cbosearch.SelectedItem = "شناسه ملی" Then
-                str2 = "shmelli  Like '%" & str1 & "%'"
+                str2 = "shmelli  Like N'%" & str1 & "%'"
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
             ElseIf cbosearch.SelectedItem = "شماره ثبت/ملی" Then
-                str2 = "shsabt  Like '%" & str1 & "%'"
+                str2 = "shsabt  Like N'%" & str1 & "%'"
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
             ElseIf cbosearch.SelectedItem = "کدپستی" Then
-                str2 = "shposti  Like '%" & str1 & "%'"
+                str2 = "shposti  Like N'%" & str1 & "%'"
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
             ElseIf cbosearch.SelectedItem = "توضیحات" Then
-                str2 = "tozihat  Like '%" & str1 & "%'"
+                str2 = "tozihat  Like N'%" & str1 & "%'"
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
             End If
 

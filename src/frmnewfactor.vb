@@ -77,9 +77,9 @@ Public Class frmnewfactor
             ElseIf ef Then
                 ' Rows are matched by the number saved in fnumber, so every row sharing that
                 ' number is changed.
-                If Not SetData("Update factorha set number='" & Replace(Trim(txtnumber.Text), "'", "''") & "',date='" & Replace(Trim(txtdate.Text), "'", "''") & "', " & _
-                "noe= '" & Replace(Trim(cbonoe.Text), "'", "''") & "', " & _
-                   "kharidar= '" & Replace(Trim(cbokharidar.Text), "'", "''") & "', " & _
+                If Not SetData("Update factorha set number=N'" & Replace(Trim(txtnumber.Text), "'", "''") & "',date=N'" & Replace(Trim(txtdate.Text), "'", "''") & "', " & _
+                "noe= N'" & Replace(Trim(cbonoe.Text), "'", "''") & "', " & _
+                   "kharidar= N'" & Replace(Trim(cbokharidar.Text), "'", "''") & "', " & _
                          "tarikhv= '" & MiladiToShamsi(Today) & "'where number='" & Replace(fnumber, "'", "''") & "'") Then
                     Exit Sub
                 End If

@@ -278,7 +278,7 @@ Public Class frmsabt
 
         ' A failed SetData ends the handler before the message, after the labels have already been
         ' updated.
-        If Not SetData("Update factorha set mablaghkol='" & majmoe & "', maliat= '" & SqlText(Trim(txtmaliat.Text)) & "', takhfif= '" & SqlText(Trim(txttakhfif.Text)) & "', ghaleb= '" & SqlText(Trim(cboghaleb.Text)) & "', ravesh= '" & SqlText(Trim(cboravesh.Text)) & "', tozihchap= '" & SqlText(Trim(txttozihchap.Text)) & "', tarikhv= '" & connection_codes.MiladiToShamsi2(Today()) & "', takhfifpercent= '" & takhfifpercent & "', mohrcheck= '" & mohrcheck & "' where number='" & SqlText(fnumber) & "'") Then
+        If Not SetData("Update factorha set mablaghkol='" & majmoe & "', maliat= '" & SqlText(Trim(txtmaliat.Text)) & "', takhfif= '" & SqlText(Trim(txttakhfif.Text)) & "', ghaleb= N'" & SqlText(Trim(cboghaleb.Text)) & "', ravesh= N'" & SqlText(Trim(cboravesh.Text)) & "', tozihchap= N'" & SqlText(Trim(txttozihchap.Text)) & "', tarikhv= '" & connection_codes.MiladiToShamsi2(Today()) & "', takhfifpercent= '" & takhfifpercent & "', mohrcheck= '" & mohrcheck & "' where number='" & SqlText(fnumber) & "'") Then
             Exit Sub
         Else
         End If
@@ -412,7 +412,7 @@ Public Class frmsabt
                     takhfifpercent = True
                 End If
                 ' Stores majmoe as the invoice total, together with the current settings.
-                If Not SetData("Update factorha set  mablaghkol='" & majmoe & "', maliat= '" & SqlText(Trim(txtmaliat.Text)) & "', takhfif= '" & SqlText(Trim(txttakhfif.Text)) & "', ghaleb= '" & SqlText(Trim(cboghaleb.Text)) & "', ravesh= '" & SqlText(Trim(cboravesh.Text)) & "', tozihchap= '" & SqlText(Trim(txttozihchap.Text)) & "', tarikhv= '" & connection_codes.MiladiToShamsi2(Today()) & "', takhfifpercent= '" & takhfifpercent & "', mohrcheck= '" & mohrcheck & "' where number='" & SqlText(fnumber) & "'") Then
+                If Not SetData("Update factorha set  mablaghkol='" & majmoe & "', maliat= '" & SqlText(Trim(txtmaliat.Text)) & "', takhfif= '" & SqlText(Trim(txttakhfif.Text)) & "', ghaleb= N'" & SqlText(Trim(cboghaleb.Text)) & "', ravesh= N'" & SqlText(Trim(cboravesh.Text)) & "', tozihchap= N'" & SqlText(Trim(txttozihchap.Text)) & "', tarikhv= '" & connection_codes.MiladiToShamsi2(Today()) & "', takhfifpercent= '" & takhfifpercent & "', mohrcheck= '" & mohrcheck & "' where number='" & SqlText(fnumber) & "'") Then
                     Exit Sub
                 Else
                 End If
@@ -498,7 +498,7 @@ Public Class frmsabt
                     takhfifpercent = True
                 End If
 
-                If Not SetData("Update factorha set mablaghkol='" & majmoe & "', maliat= '" & SqlText(Trim(txtmaliat.Text)) & "', takhfif= '" & SqlText(Trim(txttakhfif.Text)) & "', ghaleb= '" & SqlText(Trim(cboghaleb.Text)) & "', ravesh= '" & SqlText(Trim(cboravesh.Text)) & "', tozihchap= '" & SqlText(Trim(txttozihchap.Text)) & "', tarikhv= '" & connection_codes.MiladiToShamsi2(Today()) & "' , takhfifpercent= '" & takhfifpercent & "', mohrcheck= '" & mohrcheck & "' where number='" & SqlText(fnumber) & "'") Then
+                If Not SetData("Update factorha set mablaghkol='" & majmoe & "', maliat= '" & SqlText(Trim(txtmaliat.Text)) & "', takhfif= '" & SqlText(Trim(txttakhfif.Text)) & "', ghaleb= N'" & SqlText(Trim(cboghaleb.Text)) & "', ravesh= N'" & SqlText(Trim(cboravesh.Text)) & "', tozihchap= N'" & SqlText(Trim(txttozihchap.Text)) & "', tarikhv= '" & connection_codes.MiladiToShamsi2(Today()) & "' , takhfifpercent= '" & takhfifpercent & "', mohrcheck= '" & mohrcheck & "' where number='" & SqlText(fnumber) & "'") Then
                     Exit Sub
                 Else
 
@@ -608,7 +608,7 @@ Public Class frmsabt
                 lblmajmoe.Text = String.Format("{0:N0}", Long.Parse(majmoe))
                 mohrcheck = chkmohr.Checked
                 takhfifpercent = cbonoetakhfif.SelectedIndex <> 0
-                If Not SetData("Update factorha set mablaghkol='" & majmoe & "', maliat= '" & SqlText(Trim(txtmaliat.Text)) & "', takhfif= '" & SqlText(Trim(txttakhfif.Text)) & "', ghaleb= '" & SqlText(Trim(cboghaleb.Text)) & "', ravesh= '" & SqlText(Trim(cboravesh.Text)) & "', tozihchap= '" & SqlText(Trim(txttozihchap.Text)) & "', tarikhv= '" & connection_codes.MiladiToShamsi2(Today()) & "' , takhfifpercent= '" & takhfifpercent & "', mohrcheck= '" & mohrcheck & "' where number='" & SqlText(fnumber) & "'") Then
+                If Not SetData("Update factorha set mablaghkol='" & majmoe & "', maliat= '" & SqlText(Trim(txtmaliat.Text)) & "', takhfif= '" & SqlText(Trim(txttakhfif.Text)) & "', ghaleb= N'" & SqlText(Trim(cboghaleb.Text)) & "', ravesh= N'" & SqlText(Trim(cboravesh.Text)) & "', tozihchap= N'" & SqlText(Trim(txttozihchap.Text)) & "', tarikhv= '" & connection_codes.MiladiToShamsi2(Today()) & "' , takhfifpercent= '" & takhfifpercent & "', mohrcheck= '" & mohrcheck & "' where number='" & SqlText(fnumber) & "'") Then
                     Exit Sub
                 Else
 
@@ -683,17 +683,17 @@ Public Class frmsabt
         Dim adapter As New SqlCeDataAdapter
         Dim dataset As New DataSet
         Dim tables As New DataTable
-        search2.CommandText = ("select code from kalaha where kala='" & SqlText(Trim(cbokala.Text)) & "'")
+        search2.CommandText = ("select code from kalaha where kala=N'" & SqlText(Trim(cbokala.Text)) & "'")
         adapter.SelectCommand = search2
         connection.Open()
         search2.Connection = connection
         ' Assigning the price raises txtgheymat's TextChanged, which adds group separators.
         txtcode.Text = search2.ExecuteScalar()
 
-        search2.CommandText = ("select baha from kalaha where kala='" & SqlText(Trim(cbokala.Text)) & "'")
+        search2.CommandText = ("select baha from kalaha where kala=N'" & SqlText(Trim(cbokala.Text)) & "'")
         txtgheymat.Text = search2.ExecuteScalar()
 
-        search2.CommandText = ("select vahed from kalaha where kala='" & SqlText(Trim(cbokala.Text)) & "'")
+        search2.CommandText = ("select vahed from kalaha where kala=N'" & SqlText(Trim(cbokala.Text)) & "'")
         txtvahed.Text = search2.ExecuteScalar()
         txtmeghdar.Text = "1"
 
