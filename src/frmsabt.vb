@@ -725,32 +725,32 @@ Public Class frmsabt
 
             connection2.Open()
             command2.Connection = connection2
-            sherkat = command2.ExecuteScalar()
+            sherkat = Convert.ToString(command2.ExecuteScalar())
 
             command2.CommandText = "SELECT telefone FROM settings"
-            Dim modirtel As String = command2.ExecuteScalar()
+            Dim modirtel As String = Convert.ToString(command2.ExecuteScalar())
 
             command2.CommandText = "SELECT address FROM settings"
-            Dim modiraddress As String = command2.ExecuteScalar()
+            Dim modiraddress As String = Convert.ToString(command2.ExecuteScalar())
 
 
             command2.CommandText = "SELECT logo FROM settings"
-            logo = command2.ExecuteScalar()
+            logo = Convert.ToString(command2.ExecuteScalar())
 
             command2.CommandText = "SELECT mohr FROM settings"
-            mohr = command2.ExecuteScalar()
+            mohr = Convert.ToString(command2.ExecuteScalar())
 
             command2.CommandText = "SELECT sheghtesadi FROM settings"
-            Dim modirsheg As String = command2.ExecuteScalar()
+            Dim modirsheg As String = Convert.ToString(command2.ExecuteScalar())
 
             command2.CommandText = "SELECT shmelli FROM settings"
-            Dim modirsheml As String = command2.ExecuteScalar()
+            Dim modirsheml As String = Convert.ToString(command2.ExecuteScalar())
 
             command2.CommandText = "SELECT shsabt FROM settings"
-            Dim modirshsabt As String = command2.ExecuteScalar()
+            Dim modirshsabt As String = Convert.ToString(command2.ExecuteScalar())
 
             command2.CommandText = "SELECT shposti FROM settings"
-            Dim modirpostal As String = command2.ExecuteScalar()
+            Dim modirpostal As String = Convert.ToString(command2.ExecuteScalar())
 
             ' The customer is matched on a name equal to taraf, the kharidar value read in Load.
             command2.CommandText = "SELECT address FROM moshtarian where name = N'" & SqlText(taraf) & "' "

@@ -23,38 +23,38 @@ Public Class frmsettings
         cmd.Connection = conn
         dta.SelectCommand = cmd
         dta.Fill(dt, "settings")
-        txtcompany.Text = cmd.ExecuteScalar
+        txtcompany.Text = Convert.ToString(cmd.ExecuteScalar)
 
         cmd.CommandText = "SELECT name FROM settings "
-        txtname.Text = cmd.ExecuteScalar
+        txtname.Text = Convert.ToString(cmd.ExecuteScalar)
 
         cmd.CommandText = "SELECT password FROM settings "
-        txtramz.Text = cmd.ExecuteScalar
+        txtramz.Text = Convert.ToString(cmd.ExecuteScalar)
 
         cmd.CommandText = "SELECT password FROM settings "
-        txtramz.Text = cmd.ExecuteScalar
+        txtramz.Text = Convert.ToString(cmd.ExecuteScalar)
         txttekrar.Text = txtramz.Text
 
         cmd.CommandText = "SELECT telefone FROM settings "
-        txttelefone.Text = cmd.ExecuteScalar
+        txttelefone.Text = Convert.ToString(cmd.ExecuteScalar)
 
         cmd.CommandText = "SELECT address FROM settings "
-        txtaddress.Text = cmd.ExecuteScalar
+        txtaddress.Text = Convert.ToString(cmd.ExecuteScalar)
 
         cmd.CommandText = "SELECT sheghtesadi FROM settings "
-        txtsheghtesadi.Text = cmd.ExecuteScalar
+        txtsheghtesadi.Text = Convert.ToString(cmd.ExecuteScalar)
 
         cmd.CommandText = "SELECT shmelli FROM settings "
-        txtshmelli.Text = cmd.ExecuteScalar
+        txtshmelli.Text = Convert.ToString(cmd.ExecuteScalar)
 
         cmd.CommandText = "SELECT shsabt FROM settings "
-        txtshsabt.Text = cmd.ExecuteScalar
+        txtshsabt.Text = Convert.ToString(cmd.ExecuteScalar)
 
         cmd.CommandText = "SELECT shposti FROM settings "
-        txtshposti.Text = cmd.ExecuteScalar
+        txtshposti.Text = Convert.ToString(cmd.ExecuteScalar)
 
         cmd.CommandText = "SELECT logo FROM settings "
-        logo = cmd.ExecuteScalar
+        logo = Convert.ToString(cmd.ExecuteScalar)
 
         If logo = "" Then
             PictureBox1.Image = Nothing
@@ -74,7 +74,7 @@ Public Class frmsettings
 
 
         cmd.CommandText = "SELECT mohr FROM settings "
-        mohr = cmd.ExecuteScalar
+        mohr = Convert.ToString(cmd.ExecuteScalar)
         If mohr = "" Then
             PictureBox2.Image = Nothing
         Else
