@@ -19,9 +19,9 @@ Public Module connection_codes
         Command = New SqlCeCommand(sqlStr, Connection)
         Command.CommandType = CommandType.Text
         Command.CommandText = sqlStr
-        Connection.Open()
         Dim setdata_ As Boolean = True
         Try
+            Connection.Open()
             Command.ExecuteNonQuery()
         Catch ex As SqlCeException
             ' Errors with this HResult return False silently, while any other SqlCeException

@@ -88,6 +88,7 @@ Public Class frmfactorha
             cn.Open()
             cm.Connection = cn
             da.Fill(ds)
+            cn.Close()
             dt = ds.Tables(0)
 
             DataGridView1.DataSource = dt

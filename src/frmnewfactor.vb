@@ -26,11 +26,12 @@ Public Class frmnewfactor
         Dim cmd2 As SqlCeCommand
         Dim Adapter2 As SqlCeDataAdapter
         con.Open()
-        cmd2 = New SqlCeCommand("SELECT number from factorha ORDER BY id desc", con)
+        cmd2 = New SqlCeCommand("SELECT number from factorha ORDER BY CAST(number AS int) desc", con)
         Adapter2 = New SqlCeDataAdapter(cmd2)
-        ' This takes the number of the row with the highest id, not the highest number. If that
-        ' row's number is 1005, the form proposes 1006.
+        ' This takes the highest number, not the number of the newest row. If the highest is 1005,
+        ' the form proposes 1006.
         txtnumber.Text = cmd2.ExecuteScalar() + 1
+        con.Close()
 
         ' Autocomplete is set after binding, so suggestions come from the loaded customer names.
         cbokharidar.AutoCompleteMode = AutoCompleteMode.Suggest
@@ -65,6 +66,7 @@ Public Class frmnewfactor
                 End If
 
             End If
+            cn.Close()
 
             ' ef chooses between inserting a new invoice and updating an existing one.
             If Not ef Then

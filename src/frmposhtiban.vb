@@ -28,6 +28,7 @@ Public Class frmposhtiban
             path = cmd.ExecuteScalar
             txtposhtiban.Text = cmd.ExecuteScalar + dname
         End If
+        conn.Close()
 
     End Sub
 
@@ -56,6 +57,7 @@ Public Class frmposhtiban
             cmd.Connection = conn
             ' This is read back so the restore dialog opens in the newly chosen folder.
             path = cmd.ExecuteScalar
+            conn.Close()
 
             MessageBox.Show("مسیر با موفقیت ذخیره شد", "پیام", MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1, MessageBoxOptions.RtlReading Or MessageBoxOptions.RightAlign)
         End If

@@ -179,10 +179,11 @@ Public Class frmsabt
         connectionkalaha.ConnectionString = "Data Source=" & Application.StartupPath & "\Data.sdf;password=YOUR_DB_PASSWORD"
         connectionkalaha.Open()
         Dim dsResults As New DataSet
-        Dim myCommand As New SqlCeCommand("SELECT id , kala FROM kalaha", connection)
+        Dim myCommand As New SqlCeCommand("SELECT id , kala FROM kalaha", connectionkalaha)
         Dim myAdapter As New SqlCeDataAdapter(myCommand)
         Dim dt As New DataTable
         myAdapter.Fill(dsResults, "id,kala")
+        connectionkalaha.Close()
         cbokala.DataSource = dsResults.Tables("id,kala")
         cbokala.DisplayMember = "kala"
         cbokala.AutoCompleteMode = AutoCompleteMode.Suggest
@@ -333,6 +334,7 @@ Public Class frmsabt
                 DataAdapter.SelectCommand = command
                 DataAdapter.Fill(MyDataSet, "fdetails")
                 Dim radif As Long = command.ExecuteScalar()
+                connection.Close()
 
                 ' Every value is inserted as quoted Unicode text. baha holds the formatted text of
                 ' txtgheymat, e.g. "1,250,000".
@@ -370,7 +372,7 @@ Public Class frmsabt
                     i = i + 1
                 Next
 
-                DataGridView1.Sort(DataGridView1.Columns(1), System.ComponentModel.ListSortDirection.Ascending)
+                DataGridView1.Sort(DataGridView1.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
 
                 Dim jam As Long
                 Dim jambahakol As Long
@@ -432,6 +434,7 @@ Public Class frmsabt
                 connection.Open()
                 sq.Connection = connection
                 adapter.Fill(dataset)
+                connection.Close()
                 tables = dataset.Tables(0)
                 DataGridView1.DataSource = tables
                 Dim i As Integer = 1
@@ -554,6 +557,7 @@ Public Class frmsabt
                 connection.Open()
                 sq.Connection = connection
                 adapter.Fill(dataset)
+                connection.Close()
                 tables = dataset.Tables(0)
                 DataGridView1.DataSource = tables
                 Dim i As Integer = 1
@@ -669,6 +673,7 @@ Public Class frmsabt
         frmnewfactor.txtdate.Text = search3.ExecuteScalar()
         search3.CommandText = ("select kharidar from factorha where number='" & SqlText(fnumber) & "'")
         frmnewfactor.cbokharidar.Text = search3.ExecuteScalar()
+        connection.Close()
     End Sub
 
     ''' <summary>
@@ -696,6 +701,7 @@ Public Class frmsabt
         search2.CommandText = ("select vahed from kalaha where kala=N'" & SqlText(Trim(cbokala.Text)) & "'")
         txtvahed.Text = search2.ExecuteScalar()
         txtmeghdar.Text = "1"
+        connection.Close()
 
     End Sub
 
@@ -779,6 +785,7 @@ Public Class frmsabt
 
             command2.CommandText = "SELECT shposti FROM moshtarian where  name = N'" & SqlText(taraf) & "' "
             Dim tarafpostal As String = command2.ExecuteScalar()
+            connection2.Close()
 
 
 

@@ -90,6 +90,7 @@ Public Class frmsettings
             End Try
 
         End If
+        conn.Close()
     End Sub
 
     Private Sub btnreturn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnreturn.Click
