@@ -18,8 +18,7 @@ Public Module connection_codes
         Dim Connection As New SqlCeConnection(connectionString)
         Command = New SqlCeCommand(sqlStr, Connection)
         Command.CommandType = CommandType.Text
-        Command.CommandText = sqlStr
-        Dim setdata_ As Boolean = True
+        Dim result As Boolean = True
         Try
             Connection.Open()
             Command.ExecuteNonQuery()
@@ -27,9 +26,9 @@ Public Module connection_codes
             ' Errors with this HResult return False silently, while any other SqlCeException
             ' is also shown to the user; in both cases the caller sees only False.
             If ex.HResult = -2147217873 Then
-                setdata_ = False
+                result = False
             Else
-                setdata_ = False
+                result = False
                 MessageBox.Show("Error Connecting To Database: " & ex.Message & " ErrorCode: " & ex.HResult)
             End If
 
@@ -37,7 +36,7 @@ Public Module connection_codes
             Connection.Close()
             Connection.Dispose()
         End Try
-        Return setdata_
+        Return result
     End Function
     ''' <summary>
     ''' Fill opens and closes the connection itself. On a SqlCeException the message is shown
@@ -72,7 +71,6 @@ Public Module connection_codes
         Dim mah As Integer = PC.GetMonth(MDate)
         Dim rooz As Integer = PC.GetDayOfMonth(MDate)
         tarikh = Format(sal, "0000") & "/" & Format(mah, "00") & "/" & Format(rooz, "00") & " " & TimeOfDay
-        tarikh = (tarikh)
         Return tarikh
     End Function
     Public Function MiladiToShamsi2(ByVal MDate As Date) As String
@@ -82,7 +80,6 @@ Public Module connection_codes
         Dim mah As Integer = PC.GetMonth(MDate)
         Dim rooz As Integer = PC.GetDayOfMonth(MDate)
         tarikh = Format(sal, "0000") & "/" & Format(mah, "00") & "/" & Format(rooz, "00")
-        tarikh = (tarikh)
         Return tarikh
     End Function
     Public Function MiladiToShamsi3(ByVal MDate As Date) As String
@@ -92,7 +89,6 @@ Public Module connection_codes
         Dim mah As Integer = PC.GetMonth(MDate)
         Dim rooz As Integer = PC.GetDayOfMonth(MDate)
         tarikh = Format(sal, "0000") & "-" & Format(mah, "00") & "-" & Format(rooz, "00")
-        tarikh = (tarikh)
         Return tarikh
     End Function
     ''' <summary>
@@ -131,16 +127,15 @@ Public Module connection_codes
             _DateString = ""
             If ShowDayWeek Then
                 Dim wd As DayOfWeek = PersianCalendar.GetDayOfWeek(InDate)
-                ' DayOfWeek numbers Sunday as 0 through Saturday as 6; each name carries a
-                ' trailing space before the day.
+                ' Each name carries a trailing space before the day.
                 Select Case wd
-                    Case "1" : _DateString = "دوشنبه "
-                    Case "2" : _DateString = "سه شنبه "
-                    Case "3" : _DateString = "چهارشنبه "
-                    Case "4" : _DateString = "پنج شنبه "
-                    Case "5" : _DateString = "جمعه "
-                    Case "6" : _DateString = "شنبه "
-                    Case "0" : _DateString = "يکشنبه "
+                    Case DayOfWeek.Monday : _DateString = "دوشنبه "
+                    Case DayOfWeek.Tuesday : _DateString = "سه شنبه "
+                    Case DayOfWeek.Wednesday : _DateString = "چهارشنبه "
+                    Case DayOfWeek.Thursday : _DateString = "پنج شنبه "
+                    Case DayOfWeek.Friday : _DateString = "جمعه "
+                    Case DayOfWeek.Saturday : _DateString = "شنبه "
+                    Case DayOfWeek.Sunday : _DateString = "يکشنبه "
                 End Select
             End If
             _DateString = _DateString & Splits(2)
@@ -198,20 +193,19 @@ Public Module connection_codes
             = font.Size * font.FontFamily.GetLineSpacing(font.Style) /
             font.FontFamily.GetEmHeight(font.Style)
         Dim Lines() As String = text.Split(New String() {vbCrLf}, StringSplitOptions.None)
-        Lines = text.Split(New String() {vbCrLf}, StringSplitOptions.None)
-        For i_ponc = 0 To Lines.Length - 1
+        For i = 0 To Lines.Length - 1
             ' Each line starts lineSpacing lower and its height shrinks by the same amount, so
             ' every line rectangle ends at layoutRect.Bottom.
             Dim thisLineRect As _
                     New RectangleF(layoutRect.X,
-                        layoutRect.Y + i_ponc * lineSpacing,
+                        layoutRect.Y + i * lineSpacing,
                         layoutRect.Width,
                         layoutRect.Bottom - layoutRect.Y -
-                            i_ponc * lineSpacing)
+                            i * lineSpacing)
 
-            g.DrawString(Lines(i_ponc), font, brush, thisLineRect, stringFormat)
+            g.DrawString(Lines(i), font, brush, thisLineRect, stringFormat)
 
-        Next i_ponc
+        Next i
     End Sub
 
 End Module
