@@ -178,10 +178,9 @@ Public Class frmfactorha
                 Dim meghdar As Long = dr.Cells("meghdar").Value
                 Dim baha As Long = dr.Cells("baha").Value
                 Dim bahakol As Long = meghdar * baha
-                dr.Cells("bahakol").Value = (bahakol)
+                dr.Cells("bahakol").Value = bahakol
                 Dim maliat As Double = CDbl(frmsabt.txtmaliat.Text) / 100
-                dr.Cells("bahakol").Value = meghdar * baha
-                dr.Cells("maliat").Value = (bahakol * maliat)
+                dr.Cells("maliat").Value = bahakol * maliat
                 dr.Cells("mablaghkol").Value = bahakol
                 dr.Cells("radif").Value = count
                 count += 1
@@ -198,9 +197,9 @@ Public Class frmfactorha
 
 
             frmsabt.lblaghlam.Text = amadaaram.ToString
-            frmsabt.lblbahakol.Text = String.Format("{0:N0}", Long.Parse(bahakol_jame))
-            frmsabt.lblmaliat.Text = String.Format("{0:N0}", Long.Parse(maliatjame))
-            frmsabt.lblmablagh.Text = String.Format("{0:N0}", Long.Parse(mablagh))
+            frmsabt.lblbahakol.Text = String.Format("{0:N0}", bahakol_jame)
+            frmsabt.lblmaliat.Text = String.Format("{0:N0}", maliatjame)
+            frmsabt.lblmablagh.Text = String.Format("{0:N0}", mablagh)
 
             ' Discount type index 0 means txttakhfif is a fixed amount. Otherwise it is a percent
             ' of the pre-tax sum mablagh. For example, 10 percent of 30,000 is 3,000, so the total
@@ -215,8 +214,8 @@ Public Class frmfactorha
             Dim mablaghkol As Long
             mablaghkol = mablagh + maliatjame - takhfif
 
-            frmsabt.lbltakhfif.Text = String.Format("{0:N0}", Long.Parse(takhfif))
-            frmsabt.lblmajmoe.Text = String.Format("{0:N0}", Long.Parse(mablaghkol))
+            frmsabt.lbltakhfif.Text = String.Format("{0:N0}", takhfif)
+            frmsabt.lblmajmoe.Text = String.Format("{0:N0}", mablaghkol)
 
             ' This form closes only after frmsabt is fully filled. An exception anywhere above
             ' skips the close and is shown, and frmsabt stays open with whatever was set so far.

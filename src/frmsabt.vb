@@ -113,7 +113,6 @@ Public Class frmsabt
             ' txtmaliat must hold a number when this runs. Its KeyPress admits digits only, but
             ' backspace can leave it empty, and the text is converted when it is divided.
             maliat = txtmaliat.Text / 100
-            ROW.Cells("bahakol").Value = tedad * baha
             ROW.Cells("maliat").Value = bahakol * maliat
             ROW.Cells("mablaghkol").Value = bahakol
             ' radif numbers rows 1, 2, … in the order the query returned them. The sort by column
@@ -145,11 +144,11 @@ Public Class frmsabt
             jammablagh += CType(DataGridView1.Rows(j).Cells("mablaghkol").Value, Long)
         Next
         lblaghlam.Text = jam.ToString()
-        ' Long.Parse gets the Long as text and gives it back unchanged. N0 adds the current
-        ' culture's group separators, e.g. 1234567 becomes "1,234,567" in an English culture.
-        lblbahakol.Text = String.Format("{0:N0}", Long.Parse(jambahakol))
-        lblmaliat.Text = String.Format("{0:N0}", Long.Parse(jammaliat))
-        lblmablagh.Text = String.Format("{0:N0}", Long.Parse(jammablagh))
+        ' N0 adds the current culture's group separators, e.g. 1234567 becomes "1,234,567" in an
+        ' English culture.
+        lblbahakol.Text = String.Format("{0:N0}", jambahakol)
+        lblmaliat.Text = String.Format("{0:N0}", jammaliat)
+        lblmablagh.Text = String.Format("{0:N0}", jammablagh)
 
         Dim takhfifkol As Long
         ' Index 0 means the discount is a rial amount; index 1 means a percentage of jammablagh.
@@ -168,8 +167,8 @@ Public Class frmsabt
         ' discount is taken from the pre-tax total, and the tax is not reduced by it. A rial
         ' discount larger than the sum gives a negative majmoe.
         majmoe = jammablagh + jammaliat - takhfifkol
-        lbltakhfif.Text = String.Format("{0:N0}", Long.Parse(takhfifkol))
-        lblmajmoe.Text = String.Format("{0:N0}", Long.Parse(majmoe))
+        lbltakhfif.Text = String.Format("{0:N0}", takhfifkol)
+        lblmajmoe.Text = String.Format("{0:N0}", majmoe)
 
         DataGridView1.Columns(5).DefaultCellStyle.Format = "N0"
         DataGridView1.Sort(DataGridView1.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
@@ -227,7 +226,6 @@ Public Class frmsabt
             ROW.Cells("bahakol").Value = bahakol
             Dim maliat As Double
             maliat = txtmaliat.Text / 100
-            ROW.Cells("bahakol").Value = tedad * baha
             ROW.Cells("maliat").Value = bahakol * maliat
             ROW.Cells("mablaghkol").Value = bahakol
             ROW.Cells("radif").Value = i
@@ -245,9 +243,9 @@ Public Class frmsabt
             jammablagh += CType(DataGridView1.Rows(j).Cells("mablaghkol").Value, Long)
         Next
         lblaghlam.Text = jam.ToString()
-        lblbahakol.Text = String.Format("{0:N0}", Long.Parse(jambahakol))
-        lblmaliat.Text = String.Format("{0:N0}", Long.Parse(jammaliat))
-        lblmablagh.Text = String.Format("{0:N0}", Long.Parse(jammablagh))
+        lblbahakol.Text = String.Format("{0:N0}", jambahakol)
+        lblmaliat.Text = String.Format("{0:N0}", jammaliat)
+        lblmablagh.Text = String.Format("{0:N0}", jammablagh)
         Dim takhfifkol As Long
         If cbonoetakhfif.SelectedIndex = 0 Then
             takhfifkol = CType(txttakhfif.Text, Long)
@@ -260,8 +258,8 @@ Public Class frmsabt
 
         Dim majmoe As Long
         majmoe = jammablagh + jammaliat - takhfifkol
-        lbltakhfif.Text = String.Format("{0:N0}", Long.Parse(takhfifkol))
-        lblmajmoe.Text = String.Format("{0:N0}", Long.Parse(majmoe))
+        lbltakhfif.Text = String.Format("{0:N0}", takhfifkol)
+        lblmajmoe.Text = String.Format("{0:N0}", majmoe)
 
         btnedit.Visible = True
         btndelete.Enabled = True
@@ -365,7 +363,6 @@ Public Class frmsabt
                     ROW.Cells("bahakol").Value = bahakol
                     Dim maliat As Double
                     maliat = txtmaliat.Text / 100
-                    ROW.Cells("bahakol").Value = tedad * baha
                     ROW.Cells("maliat").Value = bahakol * maliat
                     ROW.Cells("mablaghkol").Value = bahakol
                     ROW.Cells("radif").Value = i
@@ -385,9 +382,9 @@ Public Class frmsabt
                     jammablagh += CType(DataGridView1.Rows(j).Cells("mablaghkol").Value, Long)
                 Next
                 lblaghlam.Text = jam.ToString()
-                lblbahakol.Text = String.Format("{0:N0}", Long.Parse(jambahakol))
-                lblmaliat.Text = String.Format("{0:N0}", Long.Parse(jammaliat))
-                lblmablagh.Text = String.Format("{0:N0}", Long.Parse(jammablagh))
+                lblbahakol.Text = String.Format("{0:N0}", jambahakol)
+                lblmaliat.Text = String.Format("{0:N0}", jammaliat)
+                lblmablagh.Text = String.Format("{0:N0}", jammablagh)
 
                 Dim takhfifkol As Long
                 If cbonoetakhfif.SelectedIndex = 0 Then
@@ -401,8 +398,8 @@ Public Class frmsabt
 
                 Dim majmoe As Long
                 majmoe = jammablagh + jammaliat - takhfifkol
-                lbltakhfif.Text = String.Format("{0:N0}", Long.Parse(takhfifkol))
-                lblmajmoe.Text = String.Format("{0:N0}", Long.Parse(majmoe))
+                lbltakhfif.Text = String.Format("{0:N0}", takhfifkol)
+                lblmajmoe.Text = String.Format("{0:N0}", majmoe)
                 If chkmohr.Checked = True Then
                     mohrcheck = True
                 Else
@@ -452,7 +449,6 @@ Public Class frmsabt
                     ROW.Cells("bahakol").Value = bahakol
                     Dim maliat As Double
                     maliat = txtmaliat.Text / 100
-                    ROW.Cells("bahakol").Value = tedad * baha
                     ROW.Cells("maliat").Value = bahakol * maliat
                     ROW.Cells("mablaghkol").Value = bahakol
                     ROW.Cells("radif").Value = i
@@ -471,9 +467,9 @@ Public Class frmsabt
                     jammablagh += CType(DataGridView1.Rows(j).Cells("mablaghkol").Value, Long)
                 Next
                 lblaghlam.Text = jam.ToString()
-                lblbahakol.Text = String.Format("{0:N0}", Long.Parse(jambahakol))
-                lblmaliat.Text = String.Format("{0:N0}", Long.Parse(jammaliat))
-                lblmablagh.Text = String.Format("{0:N0}", Long.Parse(jammablagh))
+                lblbahakol.Text = String.Format("{0:N0}", jambahakol)
+                lblmaliat.Text = String.Format("{0:N0}", jammaliat)
+                lblmablagh.Text = String.Format("{0:N0}", jammablagh)
                 Dim takhfifkol As Long
                 If cbonoetakhfif.SelectedIndex = 0 Then
                     takhfifkol = CType(txttakhfif.Text, Long)
@@ -484,8 +480,8 @@ Public Class frmsabt
                 End If
                 Dim majmoe As Long
                 majmoe = jammablagh + jammaliat - takhfifkol
-                lbltakhfif.Text = String.Format("{0:N0}", Long.Parse(takhfifkol))
-                lblmajmoe.Text = String.Format("{0:N0}", Long.Parse(majmoe))
+                lbltakhfif.Text = String.Format("{0:N0}", takhfifkol)
+                lblmajmoe.Text = String.Format("{0:N0}", majmoe)
 
                 btnedit.Visible = True
                 btndelete.Enabled = True
@@ -575,7 +571,6 @@ Public Class frmsabt
                     ROW.Cells("bahakol").Value = bahakol
                     Dim maliat As Double
                     maliat = txtmaliat.Text / 100
-                    ROW.Cells("bahakol").Value = tedad * baha
                     ROW.Cells("maliat").Value = bahakol * maliat
                     ROW.Cells("mablaghkol").Value = bahakol
                     ROW.Cells("radif").Value = i
@@ -594,9 +589,9 @@ Public Class frmsabt
                     jammablagh += CType(DataGridView1.Rows(j).Cells("mablaghkol").Value, Long)
                 Next
                 lblaghlam.Text = jam.ToString()
-                lblbahakol.Text = String.Format("{0:N0}", Long.Parse(jambahakol))
-                lblmaliat.Text = String.Format("{0:N0}", Long.Parse(jammaliat))
-                lblmablagh.Text = String.Format("{0:N0}", Long.Parse(jammablagh))
+                lblbahakol.Text = String.Format("{0:N0}", jambahakol)
+                lblmaliat.Text = String.Format("{0:N0}", jammaliat)
+                lblmablagh.Text = String.Format("{0:N0}", jammablagh)
 
                 Dim takhfifkol As Long
                 If cbonoetakhfif.SelectedIndex = 0 Then
@@ -608,8 +603,8 @@ Public Class frmsabt
                 End If
                 Dim majmoe As Long
                 majmoe = jammablagh + jammaliat - takhfifkol
-                lbltakhfif.Text = String.Format("{0:N0}", Long.Parse(takhfifkol))
-                lblmajmoe.Text = String.Format("{0:N0}", Long.Parse(majmoe))
+                lbltakhfif.Text = String.Format("{0:N0}", takhfifkol)
+                lblmajmoe.Text = String.Format("{0:N0}", majmoe)
                 mohrcheck = chkmohr.Checked
                 takhfifpercent = cbonoetakhfif.SelectedIndex <> 0
                 If Not SetData("Update factorha set mablaghkol='" & majmoe & "', maliat= '" & SqlText(Trim(txtmaliat.Text)) & "', takhfif= '" & SqlText(Trim(txttakhfif.Text)) & "', ghaleb= N'" & SqlText(Trim(cboghaleb.Text)) & "', ravesh= N'" & SqlText(Trim(cboravesh.Text)) & "', tozihchap= N'" & SqlText(Trim(txttozihchap.Text)) & "', tarikhv= '" & connection_codes.MiladiToShamsi2(Today()) & "' , takhfifpercent= '" & takhfifpercent & "', mohrcheck= '" & mohrcheck & "' where number='" & SqlText(fnumber) & "'") Then
@@ -662,7 +657,7 @@ Public Class frmsabt
 
         Dim connection As New SqlCeConnection
         Dim search3 As New SqlCeCommand
-        connection.ConnectionString = "Data Source=" & Application.StartupPath & "\Data.sdf;password=YOUR_DB_PASSWORD" + ""
+        connection.ConnectionString = "Data Source=" & Application.StartupPath & "\Data.sdf;password=YOUR_DB_PASSWORD"
         Dim adapter As New SqlCeDataAdapter
         search3.CommandText = ("select noe from factorha where number='" & SqlText(fnumber) & "'")
         adapter.SelectCommand = search3
