@@ -166,9 +166,9 @@ Public Class frmkalaha
     End Sub
 
     Private Sub txtbaha_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtbaha.KeyPress
-        ' Only backspace (8) and the ASCII digits 48 to 57 get through; every other typed key is
+        ' Only backspace and the ASCII digits 48 to 57 get through; every other typed key is
         ' swallowed.
-        If Not Asc(e.KeyChar) = 8 Then
+        If Not Asc(e.KeyChar) = Keys.Back Then
             If Not (Asc(e.KeyChar) >= 48 And Asc(e.KeyChar) <= 57) Then
                 e.Handled = True
             End If

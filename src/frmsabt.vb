@@ -1085,11 +1085,11 @@ Public Class frmsabt
     End Sub
 
     ''' <summary>
-    ''' Only ASCII digits and backspace (8) get through; every other key, including digits of other
+    ''' Only ASCII digits and backspace get through; every other key, including digits of other
     ''' scripts, is dropped. Pasted text does not pass through KeyPress.
     ''' </summary>
     Private Sub txttakhfif_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txttakhfif.KeyPress
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
         Else
             If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
                 e.Handled = True
@@ -1101,7 +1101,7 @@ Public Class frmsabt
     ''' The tax rate uses the same filter; backspace can still leave the box empty.
     ''' </summary>
     Private Sub txtmaliat_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtmaliat.KeyPress
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
         Else
             If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
                 e.Handled = True
@@ -1110,7 +1110,7 @@ Public Class frmsabt
     End Sub
 
     Private Sub txtgheymat_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtgheymat.KeyPress
-        If Asc(e.KeyChar) = 8 Then
+        If Asc(e.KeyChar) = Keys.Back Then
         Else
             If Asc(e.KeyChar) < 48 Or Asc(e.KeyChar) > 57 Then
                 e.Handled = True
