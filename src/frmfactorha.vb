@@ -6,7 +6,7 @@ Public Class frmfactorha
     ''' This holds the type filter text. The empty value gives the pattern '%%', which matches every
     ''' non-null noe.
     ''' </summary>
-    Private cb As String = ""
+    Private noefilter As String = ""
 
     Private Sub btnnew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnnew.Click
         Close()
@@ -58,9 +58,9 @@ Public Class frmfactorha
     Private Sub btndelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btndelete.Click
         ' Deleting and editing both need at least one row.
         If DataGridView1.Rows.Count = 0 Then Exit Sub
-        Dim x As DialogResult
-        x = MessageBox.Show("رکورد(های)انتخاب شده حذف شود؟", "هشدار", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2, MessageBoxOptions.RightAlign Or MessageBoxOptions.RtlReading)
-        If x = Windows.Forms.DialogResult.Yes Then
+        Dim result As DialogResult
+        result = MessageBox.Show("رکورد(های)انتخاب شده حذف شود؟", "هشدار", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2, MessageBoxOptions.RightAlign Or MessageBoxOptions.RtlReading)
+        If result = Windows.Forms.DialogResult.Yes Then
 
             ' The grid is rebound only after this loop, so row indexes and Selected flags stay
             ' fixed while rows are deleted.
@@ -187,16 +187,16 @@ Public Class frmfactorha
             Next
 
             ' The totals are summed from the cells just recalculated, not from stored values.
-            Dim amadaaram, bahakol_jame, maliatjame, mablagh As Long
+            Dim aghlam, bahakol_jame, maliatjame, mablagh As Long
             For i As Integer = 0 To frmsabt.DataGridView1.Rows.Count - 1
-                amadaaram += frmsabt.DataGridView1.Rows(i).Cells("meghdar").Value
+                aghlam += frmsabt.DataGridView1.Rows(i).Cells("meghdar").Value
                 bahakol_jame += frmsabt.DataGridView1.Rows(i).Cells("bahakol").Value
                 maliatjame += frmsabt.DataGridView1.Rows(i).Cells("maliat").Value
                 mablagh += frmsabt.DataGridView1.Rows(i).Cells("mablaghkol").Value
             Next
 
 
-            frmsabt.lblaghlam.Text = amadaaram.ToString
+            frmsabt.lblaghlam.Text = aghlam.ToString
             frmsabt.lblbahakol.Text = String.Format("{0:N0}", bahakol_jame)
             frmsabt.lblmaliat.Text = String.Format("{0:N0}", maliatjame)
             frmsabt.lblmablagh.Text = String.Format("{0:N0}", mablagh)
@@ -233,18 +233,18 @@ Public Class frmfactorha
     ''' </summary>
     Private Sub cbonoe_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbonoe.SelectedIndexChanged
         If cbonoe.SelectedIndex = 0 Then
-            cb = ""
+            noefilter = ""
         ElseIf cbonoe.SelectedIndex = 1 Then
-            cb = "فاکتور"
+            noefilter = "فاکتور"
         ElseIf cbonoe.SelectedIndex = 2 Then
-            cb = "پیش فاکتور"
+            noefilter = "پیش فاکتور"
         End If
         Dim searchkey As String = ""
         Dim strfind() As String
         Dim qstr As String = ""
         ' With an empty search box, only the type filter applies.
         If txtsearch.TextLength < 1 Then
-            qstr = "noe  Like N'%" & cb & "%'"
+            qstr = "noe  Like N'%" & noefilter & "%'"
             DataGridView1.DataSource = GetData("SELECT  *  FROM    factorha   WHERE " & qstr)
         Else
             ' Apostrophes are removed from the search text before it goes into the LIKE literals,
@@ -258,31 +258,31 @@ Public Class frmfactorha
                 strfind = New String() { _
                     "(number  Like N'%", searchkey, "%' or date like N'%", _
                     searchkey, "%' or vaziat like N'%", searchkey, "%' or kharidar like N'%", searchkey, _
-                         "%' or mablaghkol like N'%", searchkey, "%' or tozihat like N'%", searchkey, "%') and noe  Like N'%", cb, "%'"}
+                         "%' or mablaghkol like N'%", searchkey, "%' or tozihat like N'%", searchkey, "%') and noe  Like N'%", noefilter, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM    factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "شماره" Then
-                strfind = New String() {"number  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
+                strfind = New String() {"number  Like N'%", searchkey, "%' and noe  Like N'%", noefilter, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "تاریخ" Then
-                strfind = New String() {"date  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
+                strfind = New String() {"date  Like N'%", searchkey, "%' and noe  Like N'%", noefilter, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha   WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "وضعیت" Then
-                strfind = New String() {"vaziat Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
+                strfind = New String() {"vaziat Like N'%", searchkey, "%' and noe  Like N'%", noefilter, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "طرف حساب" Then
-                strfind = New String() {"kharidar  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
+                strfind = New String() {"kharidar  Like N'%", searchkey, "%' and noe  Like N'%", noefilter, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "مبلغ کل" Then
-                strfind = New String() {"mablaghkol  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
+                strfind = New String() {"mablaghkol  Like N'%", searchkey, "%' and noe  Like N'%", noefilter, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "توضیحات" Then
-                strfind = New String() {"tozihat  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
+                strfind = New String() {"tozihat  Like N'%", searchkey, "%' and noe  Like N'%", noefilter, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             End If
@@ -297,7 +297,7 @@ Public Class frmfactorha
         Dim qstr As String = ""
         Dim strfind() As String
         If txtsearch.TextLength < 1 Then
-            qstr = "noe  Like N'%" & cb & "%'"
+            qstr = "noe  Like N'%" & noefilter & "%'"
             DataGridView1.DataSource = GetData("SELECT  *  FROM    factorha   WHERE " & qstr)
         Else
             searchkey = txtsearch.Text.Replace("'", "").Trim
@@ -305,31 +305,31 @@ Public Class frmfactorha
                 strfind = New String() { _
                     "(number  Like N'%", searchkey, "%' or date like N'%", _
                     searchkey, "%' or vaziat like N'%", searchkey, "%' or kharidar like N'%", searchkey, _
-                         "%' or mablaghkol like N'%", searchkey, "%' or tozihat like N'%", searchkey, "%') and noe  Like N'%", cb, "%'"}
+                         "%' or mablaghkol like N'%", searchkey, "%' or tozihat like N'%", searchkey, "%') and noe  Like N'%", noefilter, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM    factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "شماره" Then
-                strfind = New String() {"number  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
+                strfind = New String() {"number  Like N'%", searchkey, "%' and noe  Like N'%", noefilter, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "تاریخ" Then
-                strfind = New String() {"date  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
+                strfind = New String() {"date  Like N'%", searchkey, "%' and noe  Like N'%", noefilter, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha   WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "وضعیت" Then
-                strfind = New String() {"vaziat Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
+                strfind = New String() {"vaziat Like N'%", searchkey, "%' and noe  Like N'%", noefilter, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "طرف حساب" Then
-                strfind = New String() {"kharidar  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
+                strfind = New String() {"kharidar  Like N'%", searchkey, "%' and noe  Like N'%", noefilter, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "مبلغ کل" Then
-                strfind = New String() {"mablaghkol  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
+                strfind = New String() {"mablaghkol  Like N'%", searchkey, "%' and noe  Like N'%", noefilter, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             ElseIf cbosearch.SelectedItem = "توضیحات" Then
-                strfind = New String() {"tozihat  Like N'%", searchkey, "%' and noe  Like N'%", cb, "%'"}
+                strfind = New String() {"tozihat  Like N'%", searchkey, "%' and noe  Like N'%", noefilter, "%'"}
                 qstr = String.Concat(strfind)
                 DataGridView1.DataSource = GetData("SELECT  *  FROM     factorha    WHERE  " & qstr)
             End If

@@ -64,14 +64,14 @@ Public Class frmmoshtarian
         ' btnedit.Enabled is the mode flag. It is enabled for a new customer and disabled by
         ' btnedit_Click while an existing row is being edited.
         If btnedit.Enabled Then 'insert
-            Dim y As String = "insert into moshtarian(name,telefone,email,address,sheghtesadi,shmelli,shsabt," & _
+            Dim sqlStr As String = "insert into moshtarian(name,telefone,email,address,sheghtesadi,shmelli,shsabt," & _
                               "shposti,tozihat)values(N'" & SqlText(txtname.Text) & "',N'" & SqlText(txttelefone.Text) & "',N'" & SqlText(txtemail.Text) & "',N'" & _
                               SqlText(txtaddress.Text) & "',N'" & SqlText(txtsheghtesadi.Text) & "',N'" & SqlText(txtshmelli.Text) & "',N'" & SqlText(txtshsabt.Text) & _
                               "',N'" & SqlText(txtshposti.Text) & "',N'" & SqlText(txttozih.Text) & "')"
 
             ' Any False from SetData shows the same error box and keeps the fields filled so they
             ' can be corrected.
-            If Not SetData(y) Then
+            If Not SetData(sqlStr) Then
                 MessageBox.Show("نام وارد شده تکراری است!", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, MessageBoxOptions.RightAlign Or MessageBoxOptions.RtlReading)
                 Exit Sub
             End If
@@ -172,55 +172,55 @@ Public Class frmmoshtarian
     End Sub
 
     Private Sub txtsearch_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtsearch.TextChanged
-        Dim str1 As String = ""
-        Dim str2 As String = ""
+        Dim searchkey As String = ""
+        Dim searchCriteria As String = ""
         ' An empty search box shows the whole table again.
         If txtsearch.TextLength < 1 Then
             DataGridView1.DataSource = GetData("SELECT  *  FROM   moshtarian")
         Else
             ' Quotes are removed rather than doubled, and the term is trimmed. For example, " it's
             ' " is searched as its.
-            str1 = txtsearch.Text.Replace("'", "").Trim
+            searchkey = txtsearch.Text.Replace("'", "").Trim
 
             ' Each branch compares against an item text of cbosearch exactly. If an item is
             ' renamed there but not here, no branch runs and the grid keeps its previous rows.
             If cbosearch.SelectedItem = "همه موارد" Then
-                str2 = "name  Like N'%" & str1 & "%' or company like N'%" & str1 & "%' or mobile like N'%" & str1 & "%' or telefone like N'%" & str1 & "%' or email like N'%" & str1 & _
-                    "%' or address like N'%" & str1 & "%' or sheghtesadi like N'%" & str1 & "%' or shmelli like N'%" & str1 & "%' or shsabt like N'%" & str1 & "%' or shposti like N'%" & str1 & "%' or tozihat like N'%" & str1 & "%'"
-                DataGridView1.DataSource = GetData("SELECT  *  FROM    moshtarian    WHERE  " & str2)
+                searchCriteria = "name  Like N'%" & searchkey & "%' or company like N'%" & searchkey & "%' or mobile like N'%" & searchkey & "%' or telefone like N'%" & searchkey & "%' or email like N'%" & searchkey & _
+                    "%' or address like N'%" & searchkey & "%' or sheghtesadi like N'%" & searchkey & "%' or shmelli like N'%" & searchkey & "%' or shsabt like N'%" & searchkey & "%' or shposti like N'%" & searchkey & "%' or tozihat like N'%" & searchkey & "%'"
+                DataGridView1.DataSource = GetData("SELECT  *  FROM    moshtarian    WHERE  " & searchCriteria)
             ElseIf cbosearch.SelectedItem = "نام" Then
-                str2 = "name  Like N'%" & str1 & "%'"
-                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
+                searchCriteria = "name  Like N'%" & searchkey & "%'"
+                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & searchCriteria)
             ElseIf cbosearch.SelectedItem = "شرکت" Then
-                str2 = "company  Like N'%" & str1 & "%'"
-                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian   WHERE  " & str2)
+                searchCriteria = "company  Like N'%" & searchkey & "%'"
+                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian   WHERE  " & searchCriteria)
             ElseIf cbosearch.SelectedItem = "موبایل" Then
-                str2 = "mobile Like N'%" & str1 & "%'"
-                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
+                searchCriteria = "mobile Like N'%" & searchkey & "%'"
+                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & searchCriteria)
             ElseIf cbosearch.SelectedItem = "تلفن" Then
-                str2 = "telefone  Like N'%" & str1 & "%'"
-                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
+                searchCriteria = "telefone  Like N'%" & searchkey & "%'"
+                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & searchCriteria)
             ElseIf cbosearch.SelectedItem = "ایمیل" Then
-                str2 = "email  Like N'%" & str1 & "%'"
-                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
+                searchCriteria = "email  Like N'%" & searchkey & "%'"
+                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & searchCriteria)
             ElseIf cbosearch.SelectedItem = "آدرس" Then
-                str2 = "address  Like N'%" & str1 & "%'"
-                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
+                searchCriteria = "address  Like N'%" & searchkey & "%'"
+                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & searchCriteria)
             ElseIf cbosearch.SelectedItem = "شماره اقتصادی" Then
-                str2 = "sheghtesadi  Like N'%" & str1 & "%'"
-                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
+                searchCriteria = "sheghtesadi  Like N'%" & searchkey & "%'"
+                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & searchCriteria)
             ElseIf cbosearch.SelectedItem = "شناسه ملی" Then
-                str2 = "shmelli  Like N'%" & str1 & "%'"
-                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
+                searchCriteria = "shmelli  Like N'%" & searchkey & "%'"
+                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & searchCriteria)
             ElseIf cbosearch.SelectedItem = "شماره ثبت/ملی" Then
-                str2 = "shsabt  Like N'%" & str1 & "%'"
-                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
+                searchCriteria = "shsabt  Like N'%" & searchkey & "%'"
+                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & searchCriteria)
             ElseIf cbosearch.SelectedItem = "کدپستی" Then
-                str2 = "shposti  Like N'%" & str1 & "%'"
-                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
+                searchCriteria = "shposti  Like N'%" & searchkey & "%'"
+                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & searchCriteria)
             ElseIf cbosearch.SelectedItem = "توضیحات" Then
-                str2 = "tozihat  Like N'%" & str1 & "%'"
-                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & str2)
+                searchCriteria = "tozihat  Like N'%" & searchkey & "%'"
+                DataGridView1.DataSource = GetData("SELECT  *  FROM     moshtarian    WHERE  " & searchCriteria)
             End If
 
         End If

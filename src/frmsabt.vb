@@ -760,13 +760,13 @@ Public Class frmsabt
             Dim tarafaddress As String = command2.ExecuteScalar()
 
             command2.CommandText = "SELECT telefone FROM moshtarian where  name = N'" & SqlText(taraf) & "' "
-            Dim tarateltmp As String
+            Dim taraftel As String
             ' Only the phone is checked for NULL. When no customer matches, ExecuteScalar gives
             ' Nothing, and Replace with Nothing removes the placeholder.
             If IsDBNull(command2.ExecuteScalar()) Then
-                tarateltmp = ""
+                taraftel = ""
             Else
-                tarateltmp = command2.ExecuteScalar()
+                taraftel = command2.ExecuteScalar()
             End If
 
             command2.CommandText = "SELECT sheghtesadi FROM moshtarian where  name = N'" & SqlText(taraf) & "' "
@@ -837,7 +837,7 @@ Public Class frmsabt
             html = html.Replace("[modiraddress]", modiraddress)
 
             html = html.Replace("[taraf]", taraf)
-            html = html.Replace("[telefone]", tarateltmp)
+            html = html.Replace("[telefone]", taraftel)
             html = html.Replace("[address]", tarafaddress)
             ' These placeholders take one row only, the grid's current row. The full item list
             ' goes through [tablerows].
