@@ -1,5 +1,4 @@
 Public Class frmkalaha
-    Dim cb As String = ""
 
     Private Sub btnedit_Click(sender As Object, e As EventArgs) Handles btnedit.Click
         ' With no rows there is no current cell to read from.

@@ -13,7 +13,6 @@ Public Class frmnewfactor
         Dim cmd As SqlCeCommand
         Dim DB As New DataSet
         Dim Adapter As SqlCeDataAdapter
-        Dim dt As New DataTable
         con.ConnectionString = "Data Source=" & Application.StartupPath & "\Data.sdf;password=YOUR_DB_PASSWORD"
         con.Open()
         cmd = New SqlCeCommand("SELECT name FROM moshtarian", con)
@@ -24,10 +23,8 @@ Public Class frmnewfactor
         con.Close()
 
         Dim cmd2 As SqlCeCommand
-        Dim Adapter2 As SqlCeDataAdapter
         con.Open()
         cmd2 = New SqlCeCommand("SELECT number from factorha ORDER BY CAST(number AS int) desc", con)
-        Adapter2 = New SqlCeDataAdapter(cmd2)
         ' This takes the highest number, not the number of the newest row. If the highest is 1005,
         ' the form proposes 1006.
         txtnumber.Text = cmd2.ExecuteScalar() + 1

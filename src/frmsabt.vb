@@ -37,9 +37,7 @@ Public Class frmsabt
         Dim connection As New SqlCeConnection
         Dim command2 As New SqlCeCommand
         connection.ConnectionString = "Data Source=" & Application.StartupPath & "\Data.sdf;password=YOUR_DB_PASSWORD"
-        Dim Adapter As New SqlCeDataAdapter
         command2.CommandText = ("select noe from factorha where number='" & SqlText(fnumber) & "'")
-        Adapter.SelectCommand = command2
         connection.Open()
         command2.Connection = connection
         ' noe, tarikh and taraf are kept for btnchap_Click, which prints them and looks up the
@@ -180,7 +178,6 @@ Public Class frmsabt
         Dim dsResults As New DataSet
         Dim myCommand As New SqlCeCommand("SELECT id , kala FROM kalaha", connectionkalaha)
         Dim myAdapter As New SqlCeDataAdapter(myCommand)
-        Dim dt As New DataTable
         myAdapter.Fill(dsResults, "id,kala")
         connectionkalaha.Close()
         cbokala.DataSource = dsResults.Tables("id,kala")
@@ -539,7 +536,7 @@ Public Class frmsabt
                 If txttakhfif.Text = "" Then txttakhfif.Text = 0
                 For x = 0 To DataGridView1.RowCount - 1
                     If (DataGridView1.Rows(x).Selected) Then
-                        Dim delqry As Boolean = SetData("delete from fdetails where id='" & DataGridView1.Rows(x).Cells(0).Value & "'")
+                        SetData("delete from fdetails where id='" & DataGridView1.Rows(x).Cells(0).Value & "'")
                     End If
                 Next
                 Dim connection As New SqlCeConnection
@@ -658,9 +655,7 @@ Public Class frmsabt
         Dim connection As New SqlCeConnection
         Dim search3 As New SqlCeCommand
         connection.ConnectionString = "Data Source=" & Application.StartupPath & "\Data.sdf;password=YOUR_DB_PASSWORD"
-        Dim adapter As New SqlCeDataAdapter
         search3.CommandText = ("select noe from factorha where number='" & SqlText(fnumber) & "'")
-        adapter.SelectCommand = search3
         connection.Open()
         search3.Connection = connection
         frmnewfactor.cbonoe.Text = search3.ExecuteScalar()
@@ -680,11 +675,7 @@ Public Class frmsabt
         Dim connection As New SqlCeConnection
         Dim search2 As New SqlCeCommand
         connection.ConnectionString = "Data Source=" & Application.StartupPath & "\Data.sdf;password=YOUR_DB_PASSWORD"
-        Dim adapter As New SqlCeDataAdapter
-        Dim dataset As New DataSet
-        Dim tables As New DataTable
         search2.CommandText = ("select code from kalaha where kala=N'" & SqlText(Trim(cbokala.Text)) & "'")
-        adapter.SelectCommand = search2
         connection.Open()
         search2.Connection = connection
         ' Assigning the price raises txtgheymat's TextChanged, which adds group separators.
@@ -717,8 +708,6 @@ Public Class frmsabt
         Else
             Dim command2 As New SqlCeCommand
             Dim connection2 As New SqlCeConnection
-            Dim DataAdapter As New SqlCeDataAdapter
-            Dim MyDataSet As New DataSet
             connection2.ConnectionString = "Data Source=" & Application.StartupPath & "\Data.sdf;password=YOUR_DB_PASSWORD;"
             ' Each setting comes from its own query, and ExecuteScalar takes the first row, so
             ' settings is read as a single row.

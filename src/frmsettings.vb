@@ -30,9 +30,6 @@ Public Class frmsettings
 
         cmd.CommandText = "SELECT password FROM settings "
         txtramz.Text = Convert.ToString(cmd.ExecuteScalar)
-
-        cmd.CommandText = "SELECT password FROM settings "
-        txtramz.Text = Convert.ToString(cmd.ExecuteScalar)
         txttekrar.Text = txtramz.Text
 
         cmd.CommandText = "SELECT telefone FROM settings "
@@ -106,7 +103,6 @@ Public Class frmsettings
         openfile.Filter = "Image Files (*.png)|*.png"
         openfile.RestoreDirectory = True
         If openfile.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Dim imgPath As String = openfile.FileName
             FileCopy(openfile.FileName, Application.StartupPath() & "\logo.png")
             logo = "logo.png"
             Using fs As FileStream = New FileStream(Application.StartupPath() & "\logo.png", FileMode.Open)
@@ -131,7 +127,6 @@ Public Class frmsettings
         openfile.Filter = "Image Files (*.png)|*.png"
         openfile.RestoreDirectory = True
         If openfile.ShowDialog = Windows.Forms.DialogResult.OK Then
-            Dim imgPath As String = openfile.FileName
             FileCopy(openfile.FileName, Application.StartupPath() & "\mohr.png")
             mohr = "mohr.png"
             Using fs As FileStream = New FileStream(Application.StartupPath() & "\mohr.png", FileMode.Open)
